@@ -1,4 +1,4 @@
-Namespace FenneRio
+Namespace ZendeRo_Win_24
 Partial Class BuS
     Inherits System.Windows.Forms.Form
 

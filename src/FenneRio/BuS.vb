@@ -1,13 +1,11 @@
 Imports System.Array
 Imports System.ComponentModel
 
-Namespace FenneRio
+Namespace ZendeRo_Win_24
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class BuS
     Inherits System.Windows.Forms.Form
 
-    'Wird vom Windows Form-Designer benötigt.
-    Private components As System.ComponentModel.IContainer
 
     ''' <summary>
     ''' Every control field is WithEvents, so handlers with a Handles clause attach to whatever
@@ -175,10 +173,6 @@ Partial Friend Class BuS
     Friend WithEvents mnuStVideo As ToolStripButton
     Friend WithEvents mnuTsFehler As ToolStripLabel
 
-    ''' <summary>
-    ''' Key defaults to Nothing and aktuall to False until something assigns them.
-    ''' </summary>
-    Public Key As String
     Public aktuall As Boolean
     ''' <summary>
     ''' Both picture references default to Nothing, so test them before dereferencing.
@@ -188,7 +182,6 @@ Partial Friend Class BuS
     Public BilderVerschieben As Boolean                       ' Option Bilder verschieben erlaubt (nur wenn eingeblendet)
     Public DoppelKickOK As Boolean                       ' Keine weiteren Aktionen bei Doppelclick (erster Click kann trotzdem was ausgelöst haben)
     Public FensterVorBib As FormWindowState                   ' Fenstereigenschaft vorher THUMB für Fenster ein/ausblenden
-    Public M_XY As String                                    ' Position Diashow nach Mausklick für Fenstervergleich
     ''' <summary>
     ''' A Private Const is fixed at compile time. Setting the border style elsewhere does not change
     ''' this value.
@@ -199,20 +192,6 @@ Partial Friend Class BuS
     ''' loss, e.g. 175 stays 175.
     ''' </summary>
     Public Const EingabeFensterHöheMin As Short = 175
-    ''' <summary>
-    ''' The colour arrays are declared As Object and are Nothing until assigned. With Option Strict
-    ''' On, an element must be converted before it can be used as a Color.
-    ''' </summary>
-    Public CoHgB() As Object                                  'ListenButton Editierfeld Hintergrundfarben      ' Listenbuttons Editierfeld Hintergrundfarbe
-    Public CoHgF() As Object                                  'ListenButton Editierfeld Textfarben             ' Listenbuttons Editierfeld Schriftfarbe
-    Public CoHgA() As Object                                  'ListenCheckbox2DG Auswahl Etikett Farbgebung 
-    ''' <summary>
-    ''' The three selection arrays stay Nothing until assigned. Reading Length or looping over them
-    ''' before that throws a NullReferenceException.
-    ''' </summary>
-    Public SNLwahlListe() As String                           ' Array <EINODER=... oder FSZ=..   oder von <2DG.2DB.1AZ=...> 
-    Public SNLwahlSZ() As String                             ' Array <2DG.2DB.1AZ=...> 
-    Public SNLwahlCo() As String                             ' Array <EINODER=...> 
     Private PNS As Definitionen.PosNrSatz
     ''' <summary>
     ''' These hold references to grid rows. If the grid's rows are cleared or reloaded, a held row

@@ -1,7 +1,7 @@
 Imports System.ComponentModel
 Imports System.IO
 
-Namespace FenneRio
+Namespace ZendeRo_Win_24
 Partial Public Class ProjektVerwaltung
     Inherits Form
 

@@ -1,4 +1,4 @@
-Namespace FenneRio
+Namespace ZendeRo_Win_24
 Partial Public Class ProjektVerwaltung
     Inherits System.Windows.Forms.Form
 

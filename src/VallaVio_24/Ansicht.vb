@@ -1,4 +1,4 @@
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Ansicht
     Inherits System.Windows.Forms.Form

@@ -1,7 +1,7 @@
 Imports Microsoft.VisualBasic.FileIO
 Imports BricscadDb
 
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 Partial Public Class Block
 
 
@@ -287,6 +287,76 @@ Partial Public Class Block
                 MsgBox("Fehler ### 434")
 
         End Select
+
+    End Sub
+
+
+    ''' <summary>
+    ''' The 2D counterpart of Tauschen3dH2: the selection is written once as a drawing, which then
+    ''' replaces each chosen block reference by a plain insert at its position, rotation and plane.
+    ''' </summary>
+    Public Shared Sub Tauschen2d(Optional AuswahlSatz As BricscadApp.AcadSelectionSet = Nothing, Optional Anfang As Integer = -1,
+                               Optional Ende As Integer = -1, Optional TeileNr As String = "", Optional TeileMaß As String = "",
+                               Optional XData As String = "", Optional ZahnData() As String = Nothing, Optional ZeichData() As String = Nothing)
+
+        Dim I As Short
+        Dim Name() As String
+        Dim ObjektSatz As BricscadApp.AcadSelectionSet
+        Dim Punkt1(2) As Double
+        Dim Punkt3(2) As Double
+        Dim Winkel As Double
+        Dim ZeichPfad As String = Reg.Lesen("Pfad", "Temp")
+        Dim LeerZ4Pfad As String = ZeichPfad.Replace("\", "\\")
+
+        Name = Erstellen(ZeichPfad, AuswahlSatz, Anfang, Ende, TeileNr, TeileMaß)
+
+        CAD.Prompt("Block-Objekte wählen zum tauschen:", False, False)
+
+        ObjektSatz = CAD.AuswahlsatzFenster("INSERT")
+
+        Layer.NullSetzen()
+
+        With ObjektSatz
+            For I = .Count - 1 To 0 Step -1
+
+                If .Item(I).EntityName = "AcDbBlockReference" Then
+                    Punkt1 = .Item(I).InsertionPoint
+                    Winkel = Fu.BogenmassInGrad(.Item(I).Rotation)
+                    Punkt3 = .Item(I).normal
+
+                    .Item(I).Delete()
+
+                    Dim Com2 As String =
+                        "(defun PM_EIN1()" &
+                            "(setvar""OSMODE""0)" &
+                            "(vl-cmdf""_UCS""""_W"")" &
+                            "(vl-cmdf""_UCS""""_ZA"" " & Fu.LispListErstellen(Punkt1(0), Punkt1(1), Punkt1(2), True) & " " &
+                                Fu.LispListErstellen(Punkt1(0) + Punkt3(0), Punkt1(1) + Punkt3(1), Punkt1(2) + Punkt3(2), True) & ")" &
+                            "(vl-cmdf""_-insert""""" & LeerZ4Pfad & Name(0) & """""_E""""_FINISH""(list 0 0 0) 1 1 " & Fu.DoubleInString(Winkel) & ")" &
+                        "(princ))"
+                    CAD.LispCodeStart(Com2, "(PM_EIN1)", False, False, True, False)
+
+                    Try
+                        Dim Element As Object = CAD.Bereich.item(CAD.LetztesElementIndex - 1)
+                        Select Case True
+                            Case Element Is Nothing
+                            Case ZeichData IsNot Nothing
+                                CAD.ASK_ZeichNrSchreiben(Element, ZeichData)
+                            Case ZahnData IsNot Nothing
+                                CAD.ASK_ZahnradInfoSchreiben(Element, ZahnData)
+                            Case TeileNr <> ""
+                                CAD.ASK_TeileNrSchreiben(Element, TeileNr, TeileMaß, 0, 0, 0)
+                        End Select
+                    Catch ex As Exception
+
+                    End Try
+
+                End If
+
+            Next
+        End With
+
+        If IO.File.Exists(ZeichPfad & Name(0) & ".dwg") = True Then IO.File.Delete(ZeichPfad & Name(0) & ".dwg")
 
     End Sub
 

@@ -1,7 +1,7 @@
 Imports System.IO
 Imports Microsoft.VisualBasic.FileIO
 
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 Partial Class BuS
     Inherits System.Windows.Forms.Form
 

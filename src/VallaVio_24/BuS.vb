@@ -1,4 +1,4 @@
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 Partial Friend Class BuS
     Inherits System.Windows.Forms.Form
 

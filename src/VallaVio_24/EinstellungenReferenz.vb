@@ -1,4 +1,4 @@
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Friend Class Einstellungen
     Inherits System.Windows.Forms.Form

@@ -1,6 +1,6 @@
 Imports System.ComponentModel
 
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Schraffur
     Inherits System.Windows.Forms.Form

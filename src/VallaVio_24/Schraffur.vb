@@ -7,7 +7,7 @@ Imports System
 Imports BricscadDb
 Imports Bricscad.Colors
 
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 Public Class Schraffur
 
     Public Const Key As String = "Z_SR"

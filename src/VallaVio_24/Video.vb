@@ -1,7 +1,7 @@
 Imports BricscadApp
 Imports BricscadDb
 
-Namespace VallaVio_24
+Namespace ZendeRo_Win_24
 Public Class Video
 
 

@@ -8,20 +8,6 @@ Namespace ZendeRo_Win_24
 Partial Friend Class BuS
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents SVL_SNgewählt As System.Windows.Forms.DataGridViewTextBoxColumn
-    Public WithEvents mnuTsOK1 As System.Windows.Forms.ToolStripButton
-    Friend WithEvents ET_ZeichnungNrB As System.Windows.Forms.Button
-    Friend WithEvents ESC As System.Windows.Forms.Button
-    Friend WithEvents SNL_SP1 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SNL_SP2 As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents SNL_SP3 As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents SNL_SP4 As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents SNL_SP5 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SNL_SP6 As System.Windows.Forms.DataGridViewComboBoxColumn
-    Friend WithEvents SNL_SP7 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SNL_SP8 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents mnuStVideo As System.Windows.Forms.ToolStripButton
-    Friend WithEvents mnuTsFehler As System.Windows.Forms.ToolStripLabel
 
     ' in dieser Parts sind die Ereignisprozeduren die mehrere Control betreffen.
     ' Die Ereignisprozeduren die ein Control betreffen stehen in der Parts von dem Entsprechenden Control

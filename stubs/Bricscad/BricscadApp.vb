@@ -155,9 +155,22 @@ Namespace BricscadApp
             Dokumente.Aktiv = Me
         End Sub
 
-        ''' <summary>Wird nur protokolliert, nicht ausgeführt.</summary>
+        ''' <summary>
+        ''' Wird nur protokolliert, nicht ausgeführt. Code, der auf einen Punkt wartet (PAUSE, getpoint), nimmt
+        ''' den nächsten Punkt aus BCAD_STANDIN_POINTS; ist keiner mehr da, bleibt er wartend (CMDACTIVE 1) wie
+        ''' bei einem Abbruch des Benutzers, bis ESC gesendet wird.
+        ''' </summary>
         Public Sub SendCommand(Command As String)
             Protokoll.Zeile("SendCommand " & Command.TrimEnd(ChrW(13), ChrW(10), " "c))
+            If Command.StartsWith(ChrW(27)) Then
+                Variablen("CMDACTIVE") = CShort(0)
+            ElseIf Command.IndexOf("pause", StringComparison.OrdinalIgnoreCase) >= 0 OrElse Command.IndexOf("getpoint", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                Try
+                    Utility.GetPoint()
+                Catch ex As COMException
+                    Variablen("CMDACTIVE") = CShort(1)
+                End Try
+            End If
         End Sub
 
         Public Function GetVariable(Name As String) As Object

@@ -33,6 +33,12 @@ Public Module Umgebung
         Return Application.OpenForms.Cast(Of Form).Last(Function(F) CallByName(F, "Key", CallType.Get) = Key)
     End Function
 
+    ''' <summary>Clicks a button of a tool strip as the mouse does (PerformClick raises no ItemClicked under Mono).</summary>
+    Public Sub Klicken(Knopf As ToolStripItem)
+        GetType(ToolStrip).GetMethod("OnItemClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Knopf.Owner, {New ToolStripItemClickedEventArgs(Knopf)})
+        Knopf.PerformClick()
+    End Sub
+
     ''' <summary>Answers the next message box or dialog that opens with Antwort.</summary>
     Public Sub Antworten(Antwort As DialogResult)
         Dim T As New Timer With {.Interval = 50}

@@ -21,10 +21,14 @@ Public Module Fu
         Dateiöffnen(Reg.Lesen("Pfad", "App") & Datei)
     End Sub
 
-    ''' <summary>Opens a file or address with the program the system has for it.</summary>
+    ''' <summary>Opens a file or address with the program the system has for it (xdg-open under Unix).</summary>
     Public Sub Dateiöffnen(Datei As String)
         Try
-            Process.Start(New ProcessStartInfo(Datei) With {.UseShellExecute = True})
+            If Environment.OSVersion.Platform = PlatformID.Unix Then
+                Process.Start(New ProcessStartInfo("xdg-open", """" & Datei & """") With {.UseShellExecute = False})
+            Else
+                Process.Start(New ProcessStartInfo(Datei) With {.UseShellExecute = True})
+            End If
         Catch ex As Exception
             FehlerMeldung(Sp.Fe(8) & " " & Datei)
         End Try

@@ -46,15 +46,10 @@ Public Class SchraffurTests
     <Fact>
     Public Sub S1_HilfeÖffnetDieSeiteDesFensters()
         Umgebung.Neu()
-        Dim Ordner = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
-        Dim Aufruf = IO.Path.Combine(Ordner, "aufruf.txt")
-        IO.File.WriteAllText(IO.Path.Combine(Ordner, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$@"" > " & Aufruf & vbLf)
-        Shell("chmod +x " & IO.Path.Combine(Ordner, "xdg-open"), AppWinStyle.Hide, True)
-        Environment.SetEnvironmentVariable("PATH", Ordner & ":" & Environment.GetEnvironmentVariable("PATH"))
         Dim F As Schraffur = Umgebung.Öffnen("Z_SR")
         F.mnuTsHilf.PerformClick()
         Fu.Anhalten(1)
-        Assert.EndsWith("schraffur.html", IO.File.ReadAllText(Aufruf).Trim())
+        Assert.StartsWith(Reg.Lesen("Pfad", "App") & "schraffur.html", IO.File.ReadAllText(Umgebung.Geöffnet))
     End Sub
 
     <Fact>
@@ -81,7 +76,13 @@ Public Class SchraffurTests
         Umgebung.Neu("10,20,0")
         Dim F As Schraffur = Umgebung.Öffnen("Z_SR")
         F.Abstand.Value = 2D
+        CAD.Starten()
+        ' The stand-in draws no hatch: a line stands in for the newest object, which gets the scale.
+        Dim Neuestes = Definitionen.BCadObj.ActiveDocument.ModelSpace.AddLine({0.0, 0.0, 0.0}, {1.0, 1.0, 0.0})
         F.mnuTsOK0.PerformClick()
+        Dim Typen As Object = Nothing, Werte As Object = Nothing
+        Neuestes.GetXData("ASK_MASSSTAB", Typen, Werte)
+        Assert.Equal(2.0, CDbl(Werte(1)))
         Dim L = Umgebung.Gesendet()
         Assert.Contains("SetVariable CLAYER 08_NZ", L)
         Assert.Contains("SetVariable HPNAME _USER", L)
@@ -135,6 +136,38 @@ Public Class SchraffurTests
         Assert.Equal("1:2", F.mnuTMassStab.Text)
         F.mnuTsOK0.PerformClick()
         Assert.Contains("SetVariable HPSPACE 7" & vbLf, Umgebung.Gesendet().Replace(vbCr, ""))
+    End Sub
+
+    <Fact>
+    Public Sub S6_MusterKopierenVorschauZoomenUndVideo()
+        Umgebung.Neu()
+        Dim F As Schraffur = Umgebung.Öffnen("Z_SR")
+        CAD.Starten()
+        Dim Ziel = IO.Path.Combine(CAD.ParameterGet("ROAMABLEROOTPREFIX"), "Support", "ASK Raute.pat")
+        IO.File.Delete(Ziel)
+        F.SchraffLaden.PerformClick()
+        Assert.True(IO.File.Exists(Ziel))
+        Umgebung.Klick(F.InfoBild)
+        Assert.NotNull(Application.OpenForms.OfType(Of ZoomWmf).Single().Bild.Image)
+        F.mnuStVideo.PerformClick()
+        Dim Seite = IO.File.ReadAllText(Umgebung.Geöffnet)
+        Assert.Contains("<title>" & F.Text & "</title>", Seite)
+        Assert.Contains("2D Schnittdarstellung mit Gewinden und Schraffur</h1>", Seite)
+        Assert.False(IO.File.Exists(Reg.Lesen("Pfad", "Temp") & "Video.html"))
+    End Sub
+
+    <Fact>
+    Public Sub S7_OhneZeichnungMeldungUndKeineÄnderung()
+        Umgebung.Neu("1,1,0")
+        Dim F As Schraffur = Umgebung.Öffnen("Z_SR")
+        CAD.Starten()
+        Definitionen.BCadObj.ActiveDocument.Close()
+        Dim Vorher = Umgebung.Gesendet()
+        Umgebung.Antworten(DialogResult.OK)
+        F.mnuTsOK0.PerformClick()
+        Assert.Equal(Vorher, Umgebung.Gesendet())
+        Assert.Equal(1, Umgebung.Beantwortet)
+        Assert.True(F.Visible)
     End Sub
 
 End Class

@@ -7,6 +7,8 @@ Imports Microsoft.Win32
 Public Module Umgebung
 
     Public Log As String
+    Public Geöffnet As String
+    Public Beantwortet As Integer
 
     Public Sub Neu(Optional Punkte As String = "")
         For Each F In Application.OpenForms.Cast(Of Form).ToList()
@@ -16,9 +18,19 @@ Public Module Umgebung
         Start.Vorgaben()
         Definitionen.BCadObj = Nothing
         Definitionen.LISP_ABBRUCH = False
+        Beantwortet = 0
         Log = IO.Path.GetTempFileName()
         Environment.SetEnvironmentVariable("BCAD_STANDIN_LOG", Log)
         Environment.SetEnvironmentVariable("BCAD_STANDIN_POINTS", Punkte)
+        ' A stand-in for the desktop's xdg-open: records each file opened, and its text.
+        Geöffnet = IO.Path.GetTempFileName()
+        Dim Ordner = IO.Path.GetDirectoryName(Geöffnet) & "/xdg"
+        IO.Directory.CreateDirectory(Ordner)
+        IO.File.WriteAllText(Ordner & "/xdg-open", "#!/bin/sh" & vbLf & "echo ""$1"" >> " & Geöffnet & "; cat ""$1"" >> " & Geöffnet & vbLf)
+        Shell("chmod +x " & Ordner & "/xdg-open", AppWinStyle.Hide, True)
+        If Not Environment.GetEnvironmentVariable("PATH").StartsWith(Ordner) Then
+            Environment.SetEnvironmentVariable("PATH", Ordner & ":" & Environment.GetEnvironmentVariable("PATH"))
+        End If
     End Sub
 
     ''' <summary>What the CAD stand-in was sent, a line each.</summary>
@@ -39,13 +51,19 @@ Public Module Umgebung
         Knopf.PerformClick()
     End Sub
 
+    ''' <summary>Clicks a control as the mouse does.</summary>
+    Public Sub Klick(Element As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Element, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>Answers the next message box or dialog that opens with Antwort.</summary>
     Public Sub Antworten(Antwort As DialogResult)
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
-                               Dim D = Form.ActiveForm
-                               If D Is Nothing OrElse Not D.Modal Then Exit Sub
+                               Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(F) F.Modal)
+                               If D Is Nothing Then Exit Sub
                                T.Stop()
+                               Beantwortet += 1
                                D.DialogResult = Antwort
                            End Sub
         T.Start()

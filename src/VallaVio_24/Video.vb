@@ -51,7 +51,7 @@ Public Class Video
         Pfad = Reg.Lesen("Pfad", "Temp")
         IO.File.WriteAllText(Pfad & Dateiname, html)
 
-        System.Diagnostics.Process.Start("file:///" & Pfad & Dateiname)
+        Fu.Dateiöffnen(Pfad & Dateiname)
         ' The pause gives the browser time to read the file before it is deleted below.
         Fu.Anhalten(3)
 

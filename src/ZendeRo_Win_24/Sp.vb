@@ -181,7 +181,9 @@ Public Module Sp
         "Online-Bibliothek", ' 0
         "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ' 1-15
         "", ' 16
-        "Dateien herunterladen" ' 17
+        "Dateien herunterladen", ' 17
+        "Die Bibliothek wurde nicht gefunden:", ' 18
+        "Abbrechen" ' 19
     }
 
     Private ReadOnly CAD_() As String = {

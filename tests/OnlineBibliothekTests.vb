@@ -1,0 +1,102 @@
+Imports System.IO
+
+Public Class OnlineBibliothekTests
+
+    ''' <summary>A fresh empty folder, ending in a path separator.</summary>
+    Private Shared Function NeuerOrdner() As String
+        Dim P As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(P)
+        Return P
+    End Function
+
+    ''' <summary>
+    ''' Opens the dialog modally as the callers do; once it is shown, Handeln works in it (or in the
+    ''' message box that came first). Gives back the form Handeln got. Form.ActiveForm stays Nothing
+    ''' under Xvfb without a window manager, so the last shown modal form is taken.
+    ''' </summary>
+    Private Shared Function Zeigen(Programm As String, Handeln As Action(Of Form)) As Form
+        Reg.Schreiben("OB", "Programm", Programm)
+        Dim Aktiv As Form = Nothing
+        Dim T As New Timer With {.Interval = 50}
+        AddHandler T.Tick, Sub()
+                               Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                               If D Is Nothing OrElse Not D.Modal Then Exit Sub
+                               T.Stop()
+                               Aktiv = D
+                               Handeln(D)
+                           End Sub
+        T.Start()
+        Using Dialog As New OnlineBibliothek
+            Dialog.ShowDialog()
+        End Using
+        Return Aktiv
+    End Function
+
+    ''' <summary>Picks the entry in the dialog's list and clicks OK.</summary>
+    Private Shared Function Wählen(Eintrag As String) As Action(Of Form)
+        Return Sub(D)
+                   Dim B = CType(D, OnlineBibliothek)
+                   B.Liste.SelectedItem = Eintrag
+                   B.OK.PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub O1_ProjektErscheintUnterDownload()
+        Umgebung.Neu()
+        Dim Ziel = NeuerOrdner()
+        Reg.Schreiben("Pfad", "PmDownload", Ziel)
+        Dim D = Zeigen("PM", Wählen("Musterprojekt"))
+        Assert.IsType(Of OnlineBibliothek)(D)
+        Assert.Contains("Normteile", CType(D, OnlineBibliothek).Liste.Items.Cast(Of String))
+        Assert.True(File.Exists(Ziel & "Musterprojekt" & Path.DirectorySeparatorChar & "Halter.dwg"))
+        Assert.Equal("BCAD-STANDIN", File.ReadLines(Ziel & "Musterprojekt" & Path.DirectorySeparatorChar & "Halter.dwg").First)
+        Assert.Single(Directory.GetDirectories(Ziel))
+    End Sub
+
+    <Fact>
+    Public Sub O2_BibliothekErscheintAlsOrdnerUnterBlock()
+        Umgebung.Neu()
+        Dim Block = NeuerOrdner()
+        Reg.Schreiben("Pfad", "Block", Block)
+        Dim BuS As New Attrappe.BuS
+        BuS.Show()
+        Zeigen("BS", Wählen("Normteile"))
+        Dim Ordner = Block & "Normteile" & Path.DirectorySeparatorChar
+        For Each Datei In {"Normteile_.txt", "Normteile_1.dwg", "Normteile_1.wmf", "Normteile_1.info", "Normteile_2.wmf"}
+            Assert.True(File.Exists(Ordner & Datei), Datei)
+        Next
+        Assert.Equal("Normteile", File.ReadAllLines(Ordner & "Normteile_.txt")(0))
+        Dim Zeile = BuS.SVL.SelectedRows(0)
+        Assert.Equal("Normteile", Zeile.Cells("SVL_Bezeichnung").Value)
+        Assert.Equal(Ordner, Zeile.Cells("SVL_Pfad").Value)
+        Assert.Equal(1, BuS.SVL.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub O3_FehlendeAdresseMeldetUndKopiertNichts()
+        Umgebung.Neu()
+        Dim Ziel = NeuerOrdner()
+        Reg.Schreiben("Pfad", "PmDownload", Ziel)
+        Reg.Schreiben("OB", "Adresse", Ziel & "gibtsnicht" & Path.DirectorySeparatorChar)
+        Dim Meldung = Zeigen("PM", Sub(D) D.DialogResult = DialogResult.OK)
+        Assert.NotNull(Meldung)
+        Assert.IsNotType(Of OnlineBibliothek)(Meldung)
+        Assert.Equal(Sp.OB(0), Meldung.Text)
+        Assert.Empty(Directory.GetFileSystemEntries(Ziel))
+    End Sub
+
+End Class
+
+Namespace Attrappe
+    ''' <summary>The block window's folder list as the dialog reaches it (late bound by type name).</summary>
+    Public Class BuS
+        Inherits Form
+        Public SVL As New DataGridView With {.AllowUserToAddRows = False}
+        Public Sub New()
+            SVL.Columns.Add("SVL_Bezeichnung", "")
+            SVL.Columns.Add("SVL_Pfad", "")
+            Controls.Add(SVL)
+        End Sub
+    End Class
+End Namespace

@@ -11,6 +11,7 @@ Public Module Fenster
         Select Case Key
             Case "Z_SR" : Frm = My.Forms.Schraffur
             Case "O_MA" : Frm = My.Forms.Massstab
+            Case "O_EI" : Frm = My.Forms.Einstellungen
             Case Else
                 MsgBox(Key)
                 Exit Sub

@@ -50,5 +50,8 @@ Public Module Layer
         If Neu.Count > 0 Then Satz.AddItems(Neu.ToArray)
     End Sub
 
+    ''' <summary>Die Layerarten (Seiten); O_EI/LSN_Seite hält den Namen, unter dem die Art angelegt wird.</summary>
+    Public ReadOnly Arten() As String = {"SY", "NZ", "ZE", "ME", "RS", "PN", "3E"}
+
 End Module
 End Namespace

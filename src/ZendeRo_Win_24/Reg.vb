@@ -28,5 +28,10 @@ Public Module Reg
         If Lesen(Abschnitt, Name) Is Nothing Then Schreiben(Abschnitt, Name, Standard)
     End Sub
 
+    ''' <summary>Removes all of the program's settings.</summary>
+    Public Sub AllesLöschen()
+        Registry.CurrentUser.DeleteSubKeyTree(Wurzel, False)
+    End Sub
+
 End Module
 End Namespace

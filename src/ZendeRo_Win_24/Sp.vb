@@ -231,7 +231,50 @@ Public Module Sp
     }
 
     Private ReadOnly AN_() As String = {"Ansichten"}
-    Private ReadOnly EI_() As String = {"Einstellungen"}
+    Private ReadOnly EI_() As String = {
+        "Einstellungen", ' 0
+        "Info", ' 1
+        "Sprache", ' 2
+        "CAD", ' 3
+        "Variablen", ' 4
+        "Fenster", ' 5
+        "Update", ' 6
+        "Zeichnungsinformationen anzeigen", ' 7
+        "Infotexte anzeigen", ' 8
+        "Deutsch", ' 9
+        "English", ' 10
+        "Menü in das CAD-Programm einlesen", ' 11
+        "mit Werkzeugkasten", ' 12
+        "Textstil", ' 13
+        "Schriftdatei", ' 14
+        "Texthöhe", ' 15
+        "Layernamen der Layerarten", ' 16
+        "Symbole (SY)", ' 17
+        "Schraffuren und Skizzenlinien (NZ)", ' 18
+        "Zeichnungselemente (ZE)", ' 19
+        "Maße (ME)", ' 20
+        "Rahmen und Schriftfeld (RS)", ' 21
+        "Positionsnummern (PN)", ' 22
+        "3D-Elemente (3E)", ' 23
+        "Standardeinstellungen im CAD-Programm setzen", ' 24
+        "CAD-Programm nach einem Abbruch zurücksetzen", ' 25
+        "Überstand der Mittellinien", ' 26
+        "Abstand Körperkante bis zur ersten Maßlinie", ' 27
+        "Abstand zwischen den Maßlinien", ' 28
+        "Alle Einstellungen zurücksetzen", ' 29
+        "Fenster an der zuletzt benutzten Stelle öffnen", ' 30
+        "Fenster an der gewählten Bildschirmstelle öffnen", ' 31
+        "Fenster an der Mausposition öffnen", ' 32
+        "Fenster bei der Arbeit im CAD-Programm ausblenden", ' 33
+        "Fenster am Bildschirmrand einrasten", ' 34
+        "Jetzt nach Updates suchen", ' 35
+        "Installierte Version:", ' 36
+        "Verfügbare Version:", ' 37
+        "Menü eingelesen.", ' 38
+        "CAD-Programm zurückgesetzt.", ' 39
+        "Sollen alle Einstellungen des Programms gelöscht und die Vorgaben wiederhergestellt werden?", ' 40
+        "Alle Einstellungen zurückgesetzt." ' 41
+    }
 
     Public Function A(n As Integer) As String
         Return Holen(A_, n)

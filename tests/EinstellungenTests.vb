@@ -57,7 +57,7 @@ Public Class EinstellungenTests
         Dim F = Öffnen()
         F.TAB.SelectedTab = F.tabCAD
         F.CAD_EinstellungenMenüEinlesen.PerformClick()
-        Assert.Equal(Sp.CAD(5), F.Hinweis.Text)
+        Assert.Equal(Sp.EI(42), F.Hinweis.Text)
         Assert.Equal("", Umgebung.Gesendet())
 
         CAD.Starten()
@@ -166,7 +166,7 @@ Public Class EinstellungenTests
         Dim F = Öffnen()
         F.TAB.SelectedTab = F.tabCAD
         F.CAD_Error_setzen.PerformClick()
-        Assert.Equal(Sp.CAD(5), F.Hinweis.Text)
+        Assert.Equal(Sp.EI(42), F.Hinweis.Text)
         Assert.True(Definitionen.LISP_ABBRUCH)
         F.CAD_TS_H.Value = 7
         Assert.Equal("7", Reg.Lesen("O_EI", "TS_H"))

@@ -177,7 +177,7 @@ Partial Friend Class Einstellungen
     Private Sub CAD_EinstellungenMenüEinlesen_Click(sender As Object, e As EventArgs) Handles CAD_EinstellungenMenüEinlesen.Click
 
         If CAD.ObjektSuchen(True) < 2 Then
-            Hinweis.Text = Sp.CAD(5)
+            Hinweis.Text = Sp.EI(42)
             Exit Sub
         End If
 
@@ -192,7 +192,7 @@ Partial Friend Class Einstellungen
     Private Sub CAD_Error_setzen_Click(sender As Object, e As EventArgs) Handles CAD_Error_setzen.Click
 
         If CAD.ObjektSuchen(True) < 2 Then
-            Hinweis.Text = Sp.CAD(5)
+            Hinweis.Text = Sp.EI(42)
             Exit Sub
         End If
 

@@ -250,10 +250,10 @@ Public Module Sp
         "Texthöhe", ' 15
         "Layernamen der Layerarten", ' 16
         "Symbole (SY)", ' 17
-        "Schraffuren und Skizzenlinien (NZ)", ' 18
-        "Zeichnungselemente (ZE)", ' 19
+        "Schraffuren (NZ)", ' 18
+        "Zeichnung (ZE)", ' 19
         "Maße (ME)", ' 20
-        "Rahmen und Schriftfeld (RS)", ' 21
+        "Rahmen (RS)", ' 21
         "Positionsnummern (PN)", ' 22
         "3D-Elemente (3E)", ' 23
         "Standardeinstellungen im CAD-Programm setzen", ' 24
@@ -273,7 +273,8 @@ Public Module Sp
         "Menü eingelesen.", ' 38
         "CAD-Programm zurückgesetzt.", ' 39
         "Sollen alle Einstellungen des Programms gelöscht und die Vorgaben wiederhergestellt werden?", ' 40
-        "Alle Einstellungen zurückgesetzt." ' 41
+        "Alle Einstellungen zurückgesetzt.", ' 41
+        "Keine Zeichnung im CAD-Programm offen." ' 42
     }
 
     Public Function A(n As Integer) As String

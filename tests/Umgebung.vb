@@ -37,8 +37,8 @@ Public Module Umgebung
     Public Sub Antworten(Antwort As DialogResult)
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
-                               Dim D = Form.ActiveForm
-                               If D Is Nothing OrElse Not D.Modal Then Exit Sub
+                               Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(F) F.Modal)
+                               If D Is Nothing Then Exit Sub
                                T.Stop()
                                D.DialogResult = Antwort
                            End Sub

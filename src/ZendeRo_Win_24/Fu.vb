@@ -133,5 +133,11 @@ Public Module Fu
         MessageBox.Show(Text, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
     End Sub
 
+    ''' <summary>The factor of a view scale text: "1:2" gives 0.5, "2:1" gives 2.</summary>
+    Public Function MassStabFaktor(M As String) As Double
+        Dim T() As String = M.Split(":"c)
+        Return StringInDouble(T(0)) / StringInDouble(T(1))
+    End Function
+
 End Module
 End Namespace

@@ -230,7 +230,41 @@ Public Module Sp
         "Höhe" ' 8
     }
 
-    Private ReadOnly AN_() As String = {"Ansichten"}
+    Private ReadOnly AN_() As String = {
+        "Ansichten", ' 0
+        "Ansicht", ' 1
+        "Schnitt", ' 2
+        "Detail", ' 3
+        "Bruch", ' 4
+        "Draufsicht", ' 5
+        "Standard", ' 6
+        "Alle", ' 7
+        "Maßstab der neuen Ansichten", ' 8
+        "Zusätzliche Ansicht aus einer vorhandenen Ansicht", ' 9
+        "Maßstab", ' 10
+        "Maßstab der gewählten Ansichten ändern", ' 11
+        "Maßstabsliste bearbeiten", ' 12
+        "Ansichten exportieren", ' 13
+        "Ansichten in den Ursprung schieben", ' 14
+        "Projektionsmethode 1 (Europa)", ' 15
+        "Projektionsmethode 3 (Amerika)", ' 16
+        "Verdeckte Kanten", ' 17
+        "Verdeckte Tangentialkanten", ' 18
+        "Sichtbare Tangentialkanten", ' 19
+        "Ansichten automatisch aktualisieren", ' 20
+        "Ansichtsfenster", ' 21
+        "Ansichtsfenster automatisch", ' 22
+        "Schnittstil", ' 23
+        "Detailstil", ' 24
+        "Radius", ' 25
+        "Ansicht von vorne", ' 26
+        "Ansicht von hinten", ' 27
+        "Ansicht von links", ' 28
+        "Ansicht von rechts", ' 29
+        "Ansicht von oben", ' 30
+        "Ansicht von unten", ' 31
+        "Erzeugt die Basisansicht und die gewählten Ansichten (auch Doppelklick auf die Plätze)." ' 32
+    }
     Private ReadOnly EI_() As String = {"Einstellungen"}
 
     Public Function A(n As Integer) As String

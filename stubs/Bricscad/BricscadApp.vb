@@ -373,6 +373,8 @@ Namespace BricscadApp
             V("HPBACKGROUNDCOLOR") = "."
             V("MODEMACRO") = ""
             V("ROAMABLEROOTPREFIX") = Path.Combine(Path.GetTempPath(), "bcad_standin") & Path.DirectorySeparatorChar
+            V("PROJECTIONTYPE") = CShort(0)
+            V("VIEWUPDATEAUTO") = CShort(1)
             Return V
         End Function
     End Module

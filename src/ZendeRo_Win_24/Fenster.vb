@@ -12,6 +12,7 @@ Public Module Fenster
             Case "Z_SR" : Frm = My.Forms.Schraffur
             Case "O_MA" : Frm = My.Forms.Massstab
             Case "O_EI" : Frm = My.Forms.Einstellungen
+            Case "V_AN" : Frm = My.Forms.Ansicht
             Case Else
                 MsgBox(Key)
                 Exit Sub

@@ -139,7 +139,10 @@ Public Module Sp
         "Aktive Zeichnung als STL an das 3D-Druck-Programm", ' 57
         "Abblendung von Referenzen", ' 58
         "Abblendung von Referenzen einstellen", ' 59
-        "", "", "", "", ' 60-63
+        "Sollen die gewählten Zeichnungen gelöscht werden?", ' 60
+        "Abbrechen", ' 61
+        "Neuer Name:", ' 62
+        "Vorlage:", ' 63
         "Projektpfad hinzufügen", ' 64
         "Vorschaubild erstellt.", ' 65
         "Keine aktive Zeichnung in der Liste.", ' 66
@@ -157,7 +160,10 @@ Public Module Sp
         "Fehler beim Schließen.", ' 78
         "Eine geöffnete Zeichnung kann nicht umbenannt werden.", ' 79
         "Bitte genau eine Zeichnung wählen.", ' 80
-        "", "", "", "", ' 81-84
+        "Suchtext nicht gefunden: ", ' 81
+        "Geöffnete Zeichnungen werden nicht gelöscht:", ' 82
+        "Der Name ist ungültig oder schon vorhanden.", ' 83
+        "", ' 84
         "Neue Zeichnung angelegt.", ' 85
         "Zeichnung aus der Auswahl angelegt.", ' 86
         "Fehler beim Anlegen der Zeichnung.", ' 87

@@ -580,6 +580,8 @@ Partial Public Class ProjektVerwaltung
         Reg.Schreiben(Key, "L1_Sort_ColumnNamen", L1.Columns(e.ColumnIndex).Name)
 
         DB_DateiSichern()
+        ' The marked rows moved with the sort.
+        L1_Markieren()
 
     End Sub
     Private Sub L1_Ts_Öffnen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Öffnen.Click

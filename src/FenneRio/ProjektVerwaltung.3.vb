@@ -35,7 +35,7 @@ Partial Public Class ProjektVerwaltung
                 For k = 0 To positionen.Length - 1
                     ' ".ToUpper" applies only to the literal, so the path ends in ".DWG". The
                     ' comparison below ignores case, so this does not affect matching.
-                    z = projektverzeichnis & L1.Rows(CInt(positionen(k))).Cells(1).Value & ".dwg".ToUpper
+                    z = projektverzeichnis & L1.Rows(CInt(positionen(k))).Cells("L1_DateiNamen").Value & ".dwg".ToUpper
 
                     ' Runs from the last document down to the first because closing a document
                     ' removes it from the collection, and counting down keeps the indices not yet

@@ -28,13 +28,14 @@ Partial Public Class ProjektVerwaltung
         L1_SuchListe.Text = CStr(Reg.Lesen(Key, "SuchText"))
     End Sub
 
-    ''' <summary>Vorschau (SC3.Panel1) und Verzeichnisbaum (SC3.Panel2) ein/aus, Teilerabstände, sichtbare Spalten (SE).</summary>
+    ''' <summary>Optionen (SC1.Panel2, TsErw), Vorschau (SC3.Panel1) und Verzeichnisbaum (SC3.Panel2) ein/aus, Teilerabstände, sichtbare Spalten (SE).</summary>
     Private Sub OP_EinAus()
         Try
             SC2.SplitterDistance = CInt(Reg.Lesen(Key, "SC2"))
             SC3.SplitterDistance = CInt(Reg.Lesen(Key, "SC3"))
         Catch ex As Exception
         End Try
+        SC1.Panel2Collapsed = Not CBool(Reg.Lesen(Key, "TsErw"))
         SC2.Panel1Collapsed = Not OP_BildEin.Checked And Not OP_VerzeichnissEin.Checked
         If OP_BildEin.Checked Or OP_VerzeichnissEin.Checked Then
             SC3.Panel1Collapsed = Not OP_BildEin.Checked
@@ -49,6 +50,7 @@ Partial Public Class ProjektVerwaltung
     Friend Sub OptionenTabÖffnen()
         mnuTsErw.Checked = True
         Reg.Schreiben(Key, "TsErw", True)
+        OP_EinAus()
         Fenster.Anpassen(Me, Key, 4)
     End Sub
 
@@ -384,7 +386,7 @@ Partial Public Class ProjektVerwaltung
     End Sub
 
     ''' <summary>NurVorschau: löscht die Vorschaubilder der markierten Zeichnungen; sonst (nach Frage)
-    ''' Zeichnung und Vorschaubild in den Papierkorb - offene und gesperrte bleiben.</summary>
+    ''' Zeichnung und Vorschaubild - offene und gesperrte bleiben.</summary>
     Private Sub DateienLöschen(NurVorschau As Boolean)
         Dim Z As List(Of DataGridViewRow) = MarkierteZeilen()
         InAnz("")
@@ -415,7 +417,7 @@ Partial Public Class ProjektVerwaltung
                         Continue For
                     End If
                     For Each D In {N & ".dwg", N & ".wmf"}
-                        If File.Exists(D) Then My.Computer.FileSystem.DeleteFile(D, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        If File.Exists(D) Then File.Delete(D)
                     Next
                     L1.Rows.Remove(R)
                 Next
@@ -565,6 +567,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         If Not aktuall Then Exit Sub
         Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
+        OP_EinAus()
         Fenster.Anpassen(Me, Key, 4)
         Fenster.GrößeSichern(Me, Key)
     End Sub

@@ -13,6 +13,7 @@ Public Module Fenster
             Case "O_MA" : Frm = My.Forms.Massstab
             Case "O_EI" : Frm = My.Forms.Einstellungen
             Case "V_AN" : Frm = My.Forms.Ansicht
+            Case "V_OE" : Frm = My.Forms.ProjektVerwaltung
             Case Else
                 MsgBox(Key)
                 Exit Sub

@@ -10,25 +10,28 @@ Public Class OnlineBibliothekTests
     End Function
 
     ''' <summary>
-    ''' Opens the dialog modally as the callers do; once it is shown, Handeln works in it (or in the
-    ''' message box that came first). Gives back the form Handeln got. Form.ActiveForm stays Nothing
-    ''' under Xvfb without a window manager, so the last shown modal form is taken.
+    ''' Once a modal form is shown, Handeln works in it (the dialog, or the message box that came
+    ''' first); Öffnen opens the dialog as a caller does. Gives back the form Handeln got.
     ''' </summary>
-    Private Shared Function Zeigen(Programm As String, Handeln As Action(Of Form)) As Form
+    Private Shared Function Zeigen(Programm As String, Handeln As Action(Of Form), Optional Öffnen As Action = Nothing) As Form
         Reg.Schreiben("OB", "Programm", Programm)
         Dim Aktiv As Form = Nothing
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
                                Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
-                               If D Is Nothing OrElse Not D.Modal Then Exit Sub
+                               If D Is Nothing Then Exit Sub
                                T.Stop()
                                Aktiv = D
                                Handeln(D)
                            End Sub
         T.Start()
-        Using Dialog As New OnlineBibliothek
-            Dialog.ShowDialog()
-        End Using
+        If Öffnen IsNot Nothing Then
+            Öffnen()
+        Else
+            Using Dialog As New OnlineBibliothek
+                Dialog.ShowDialog()
+            End Using
+        End If
         Return Aktiv
     End Function
 
@@ -46,8 +49,10 @@ Public Class OnlineBibliothekTests
         Umgebung.Neu()
         Dim Ziel = NeuerOrdner()
         Reg.Schreiben("Pfad", "PmDownload", Ziel)
-        Dim D = Zeigen("PM", Wählen("Musterprojekt"))
+        Dim PV As ProjektVerwaltung = Umgebung.Öffnen("V_OE")
+        Dim D = Zeigen("PM", Wählen("Musterprojekt"), Sub() PV.L0_Ts_Download.PerformClick())
         Assert.IsType(Of OnlineBibliothek)(D)
+        Assert.Contains("Musterprojekt", PV.L0.Nodes.Cast(Of TreeNode).Select(Function(K) K.Text))
         Assert.Contains("Normteile", CType(D, OnlineBibliothek).Liste.Items.Cast(Of String))
         Assert.True(File.Exists(Ziel & "Musterprojekt" & Path.DirectorySeparatorChar & "Halter.dwg"))
         Assert.Equal("BCAD-STANDIN", File.ReadLines(Ziel & "Musterprojekt" & Path.DirectorySeparatorChar & "Halter.dwg").First)

@@ -357,6 +357,7 @@ Partial Public Class ProjektVerwaltung
         Call NetzwerkEvents(False)
         OnlineBibliothek.ShowDialog()
         Call NetzwerkEvents(True)
+        L0_VerZeichnisAK()
     End Sub
 
     Private Sub L0_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles L0.AfterSelect

@@ -31,7 +31,6 @@ Partial Class BuS
             E_Höhe.Enabled = b
             E_Länge.Enabled = b
             If Not b Then
-                E_URL.Text = ""
                 E_ZeichnungNr.Text = ""
                 E_ZeichnungNr.Tag = ""
                 E_Bezeichnung1.Text = ""
@@ -54,6 +53,7 @@ Partial Class BuS
         ' result.
         OnlineBibliothek.ShowDialog()
         SVL_EinträgeSichern()
+        If SVL_ListeAK(True) Then If SNL_ListeAK() Then DIA_ListeAk(-1)
         AnzeigeAK()
     End Sub
     Sub AnzeigeAK()
@@ -93,10 +93,10 @@ Partial Class BuS
         mnuTsErw.Visible = sichtbar(5)
         SC1.Panel1Collapsed = sichtbar(6)
     End Sub
-    Private Sub mSVL_Auf_Click(sender As Object, e As EventArgs)
+    Private Sub mSVL_Auf_Click(sender As Object, e As EventArgs) Handles mSVL_Auf.Click
         SVL_Auf(True)
     End Sub
-    Private Sub mnuTe_Auf_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTe_Auf_Click(sender As Object, e As EventArgs) Handles mnuTe_Auf.Click
         Ein_Auf(True)
     End Sub
     Private Sub SVL_Auf(wechsel As Boolean)
@@ -183,7 +183,7 @@ Partial Class BuS
         SC1.SplitterDistance = Reg.Lesen(Key, "Wmax") - b
         Reg.Schreiben(Key, "Wmin", SC1.SplitterDistance)
     End Sub
-    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove, mnuTsOK1.MouseMove, mnuStVideo.MouseMove
+    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove, mnuTsOK1.MouseMove, mnuStVideo.MouseMove, SVL.MouseMove, mDIA.MouseMove, mSNL.MouseMove, mSVL.MouseMove
         ' Any open cell edit in SNL is committed before the window is brought to the front.
         SNL.EndEdit()
         Fenster.InVordergrund(Me, ContainsFocus)

@@ -9,7 +9,7 @@ Partial Class BuS
 
     '###################UI
 
-    Private Sub SNL_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs)
+    Private Sub SNL_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles SNL.CellEndEdit
 
         If aktuall And SNLRowEdit IsNot Nothing And e.ColumnIndex = 0 Then
             ' aktuall is cleared while the cells are changed, so handlers that check it do not
@@ -60,6 +60,7 @@ Partial Class BuS
                     Next
                     SNLRowEdit.Cells("SNL_SP1").Value = NamNeu
                     SVLRowEdit.Cells("SVL_SNgewählt").Value = NamNeu
+                    SVL_EinträgeSichern()
 
                     SNLRowEdit = Nothing
                     SVLRowEdit = Nothing
@@ -69,7 +70,7 @@ Partial Class BuS
         End If
     End Sub
 
-    Private Sub mSNL_NeueSeite_Click(sender As Object, e As EventArgs)
+    Private Sub mSNL_NeueSeite_Click(sender As Object, e As EventArgs) Handles mSNL_NeueSeite.Click
         Dim n As Int16
         Dim i As Int16 = 0
         Dim Pfad As String
@@ -101,11 +102,11 @@ Partial Class BuS
         If SNL_ListeAK() Then DIA_ListeAk(-1)
         SVL_EinträgeSichern()
         AnzeigeAK()
-        Reg.Schreiben(Key, "SNLopt", True)
+        Reg.Schreiben(Key, "SNLopt", False)
         snlOptionenEA(True)
     End Sub
 
-    Private Sub mSNL_Löschen_Click(sender As Object, e As EventArgs)
+    Private Sub mSNL_Löschen_Click(sender As Object, e As EventArgs) Handles mSNL_Löschen.Click
         Try
             aktuall = False
             Dim n As Int16
@@ -149,16 +150,16 @@ Partial Class BuS
 
     End Sub
 
-    Private Sub mSNL_Hilfe_Click(sender As Object, e As EventArgs)
+    Private Sub mSNL_Hilfe_Click(sender As Object, e As EventArgs) Handles mSNL_Hilfe.Click
         Fu.HilfeDateiStart("b-s_seitennamen.html")
     End Sub
 
-    Private Sub mSNL_Auf_Click(sender As Object, e As EventArgs)
+    Private Sub mSNL_Auf_Click(sender As Object, e As EventArgs) Handles mSNL_Auf.Click
         snlOptionenEA(True)
     End Sub
 
     '####################### ICO
-    Private Sub E_URL_KeyUp(sender As Object, e As KeyEventArgs)
+    Private Sub E_URL_KeyUp(sender As Object, e As KeyEventArgs) Handles E_I.KeyUp, E_ZeichnungNr.KeyUp, E_Bezeichnung1.KeyUp, E_Bezeichnung2.KeyUp, E_TeileMaß.KeyUp, E_URL.KeyUp, E_Breite.KeyUp, E_Höhe.KeyUp, E_Länge.KeyUp
 
         ' Enter without Ctrl moves focus through a fixed cycle: text, drawing no. (if visible),
         ' desc1, desc2, dimensions, URL (if visible), width, height, length, then back to text.
@@ -222,7 +223,7 @@ Partial Class BuS
         End If
     End Sub
 
-    Private Sub InfoEditTest_TextChanged(sender As Object, e As EventArgs)
+    Private Sub InfoEditTest_TextChanged(sender As Object, e As EventArgs) Handles E_I.TextChanged, E_ZeichnungNr.TextChanged, E_Bezeichnung1.TextChanged, E_Bezeichnung2.TextChanged, E_TeileMaß.TextChanged, E_URL.TextChanged, E_Breite.ValueChanged, E_Höhe.ValueChanged, E_Länge.ValueChanged
         If aktuall Then
             ' While aktuall is set, every keystroke saves the info file at once.
             EingabeWechsel()
@@ -262,12 +263,12 @@ Partial Class BuS
         End If
     End Sub
 
-    Private Sub InfoEditTest_LostFocus(sender As Object, e As EventArgs)
+    Private Sub InfoEditTest_LostFocus(sender As Object, e As EventArgs) Handles E_I.Leave, E_ZeichnungNr.Leave, E_Bezeichnung1.Leave, E_Bezeichnung2.Leave, E_TeileMaß.Leave, E_URL.Leave, E_Breite.Leave, E_Höhe.Leave, E_Länge.Leave
         If aktuall Then TextSichern() ' nur eins mal, sonst Mehrfach lauf durch mehr Controls LostFocus
     End Sub
 
 
-    Private Sub E_URLB_Click(sender As Object, e As EventArgs)
+    Private Sub E_URLB_Click(sender As Object, e As EventArgs) Handles E_URLB.Click
         Try
             Diagnostics.Process.Start(E_URL.Text)
         Catch ex As Exception
@@ -275,7 +276,7 @@ Partial Class BuS
         End Try
     End Sub
 
-    Private Sub mnuTeHilfe_Click_1(sender As Object, e As EventArgs)
+    Private Sub mnuTeHilfe_Click_1(sender As Object, e As EventArgs) Handles mnuTeHilfe.Click
         Fu.HilfeDateiStart("b-s_text.html")
     End Sub
 
@@ -483,7 +484,7 @@ Partial Class BuS
                         "<iframe width=""638"" height=""360"" src=""https://www.youtube.com/embed/LTT5Z88hg20"" title=""BRICSCAD und B&amp;S Blöcke neu anordnen"" frameborder=""0"" allow=""accelerometer; autoplay; clipboard-write; encrypted-media; gyroscope; picture-in-picture; web-share"" allowfullscreen></iframe>"})
     End Sub
 
-    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs)
+    Private Sub mnuTsErw_Click(sender As Object, e As EventArgs) Handles mnuTsErw.Click
         ' The registry write is skipped while aktuall is False, so Checked changes made while it
         ' is cleared do not store the option.
         If aktuall Then

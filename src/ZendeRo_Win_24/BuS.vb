@@ -20,7 +20,7 @@ Partial Friend Class BuS
         Dim PfadVorgabe As String = Reg.Lesen("Pfad", "Block")
 
         ' Defaults are written before any setting of this form is read further down.
-        Reg.Vorgabe(Key, "InfoEin", True)
+        Reg.Vorgabe("O_EI", "InfoEin", True)
         Reg.Vorgabe(Key, "L", 100)
         Reg.Vorgabe(Key, "T", 100)
         Reg.Vorgabe(Key, "Wmin", 500)
@@ -115,7 +115,6 @@ Partial Friend Class BuS
             mnuStVideo.Visible = False
         End If
 
-        DiaCursorAK()
         mDIA_VerschiebenEin.Checked = BilderVerschieben
         mDIA.Cursor = Cursors.Hand
 
@@ -187,6 +186,7 @@ Partial Friend Class BuS
         mDIA_TooltipsEin.Checked = CBool(Reg.Lesen("O_EI", "InfoEin"))
         BilderVerschieben = CBool(Reg.Lesen("O_EI", "BilderVerschieben"))
         mDIA_VerschiebenEin.Checked = BilderVerschieben
+        DiaCursorAK()
         mSVL.Cursor = Cursors.Hand
         mSNL.Cursor = Cursors.Hand
 

@@ -11,6 +11,7 @@ Public Module Fenster
         Select Case Key
             Case "Z_SR" : Frm = My.Forms.Schraffur
             Case "O_MA" : Frm = My.Forms.Massstab
+            Case "P_BS" : Frm = My.Forms.BuS
             Case Else
                 MsgBox(Key)
                 Exit Sub

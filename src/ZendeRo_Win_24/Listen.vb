@@ -34,5 +34,10 @@ Public Module Listen
         Return Satz
     End Function
 
+    ''' <summary>The customer's parts (RefListeKunden.csv).</summary>
+    Public Function RefListeKundenSuchen(TeileNr As String, Meldung As Boolean) As Definitionen.PosNrSatz
+        Return RefListeSuchen("RefListeKunden.csv", TeileNr, Meldung)
+    End Function
+
 End Module
 End Namespace

@@ -170,6 +170,8 @@ Namespace BricscadApp
                 Catch ex As COMException
                     Variablen("CMDACTIVE") = CShort(1)
                 End Try
+            ElseIf Command.IndexOf("WMFOUT", StringComparison.OrdinalIgnoreCase) >= 0 Then
+                Vorschau.Schreiben(Command)
             End If
         End Sub
 
@@ -375,6 +377,16 @@ Namespace BricscadApp
             V("ROAMABLEROOTPREFIX") = Path.Combine(Path.GetTempPath(), "bcad_standin") & Path.DirectorySeparatorChar
             Return V
         End Function
+    End Module
+
+    ''' <summary>WMFOUT: schreibt an den ersten "....wmf"-Pfad des Befehls ein leeres Metafile (kein Bild der Objekte).</summary>
+    Friend Module Vorschau
+        Private ReadOnly Leer As Byte() = {&HD7, &HCD, &HC6, &H9A, &H0, &H0, &H0, &H0, &H0, &H0, &HE8, &H3, &HE8, &H3, &HA0, &H5, &H0, &H0, &H0, &H0, &HB1, &H52, &H1, &H0, &H9, &H0, &H0, &H3, &HC, &H0, &H0, &H0, &H0, &H0, &H3, &H0, &H0, &H0, &H0, &H0, &H3, &H0, &H0, &H0, &H0, &H0}
+
+        Sub Schreiben(Befehl As String)
+            Dim M = Text.RegularExpressions.Regex.Match(Befehl, """([^""]+\.wmf)""", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If M.Success Then File.WriteAllBytes(M.Groups(1).Value, Leer)
+        End Sub
     End Module
 
 End Namespace

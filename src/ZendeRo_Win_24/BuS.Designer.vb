@@ -76,7 +76,7 @@ Partial Class BuS
         PanelSvl.Controls.Add(mSVL)
 
         'Seitenliste; Spalten in der Reihenfolge der Seitendatei (Zeile 0 bis 7)
-        SNL_SP1 = New DataGridViewTextBoxColumn With {.Name = "SNL_SP1", .Width = 120, .ReadOnly = True}
+        SNL_SP1 = New DataGridViewTextBoxColumn With {.Name = "SNL_SP1", .Width = 120}
         SNL_SP2 = Wahl("SNL_SP2", SNLwahlListe, 90)
         SNL_SP3 = Wahl("SNL_SP3", SNLwahlSZ, 55)
         SNL_SP4 = Wahl("SNL_SP4", SNLwahlSZ, 55)

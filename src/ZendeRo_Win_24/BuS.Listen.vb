@@ -105,7 +105,8 @@ Partial Class BuS
         For Each Datei In Directory.GetFiles(S.Cells("SVL_Pfad").Value, "*_.txt")
             Dim Name As String = Path.GetFileName(Datei.Replace("\", "/"))
             Dim Z() As String = File.ReadAllLines(Datei)
-            SNL.Rows.Add(Name.Substring(0, Name.Length - 5), SNLwahlListe(CInt(Z(4))), Z(2), Z(3), Z(4), SNLwahlCo(CInt(Z(6))), Z(6), Z(7))
+            ' Nur der Name ist gesperrt (Umbenennen gibt ihn frei)
+            SNL.Rows(SNL.Rows.Add(Name.Substring(0, Name.Length - 5), SNLwahlListe(CInt(Z(4))), Z(2), Z(3), Z(4), SNLwahlCo(CInt(Z(6))), Z(6), Z(7))).Cells(0).ReadOnly = True
         Next
         SNL.Sort(SNL_SP1, If(Reg.Lesen(Key, "SNL_Sort") = "Descending", ListSortDirection.Descending, ListSortDirection.Ascending))
         Dim Gewählt As DataGridViewRow = Nothing

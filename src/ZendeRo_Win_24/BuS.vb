@@ -447,9 +447,8 @@ Partial Friend Class BuS
 
     Private Sub mDIA_Zoom_Click(sender As Object, e As EventArgs) Handles mDIA_Zoom.Click
         ZoomWmf.Show()
-        ' Image.FromFile keeps the .wmf open for as long as the image lives, and throws when the
-        ' file does not exist.
-        ZoomWmf.Bild.Image = Image.FromFile(DiaSelectObj.Tag & ".wmf")
+        ' A copy of the .wmf, so the file stays free for moving and deleting the block.
+        ZoomWmf.Bild.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(DiaSelectObj.Tag & ".wmf")))
         ZoomWmf.Bild.BackColor = DiaSelectObj.BackColor
     End Sub
 

@@ -264,4 +264,32 @@ Public Class BuSTests
         Assert.True(F.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub Regeln_UmbenennenAbgelehntAbbruchOhneAuswahlLeereStellen()
+        Dim F = Öffne()
+        File.WriteAllLines(Teile & "Muttern_.txt", {"Muttern", "frei", "4", "4", "0", "frei", "2", "PB1"})
+        F.mSNL_Umbenennen.PerformClick()
+        F.SNL.EditingControl.Text = "Muttern"
+        F.SNL.EndEdit()
+        F.mSNL_Umbenennen.PerformClick()
+        F.SNL.EditingControl.Text = ""
+        F.SNL.EndEdit()
+        Assert.Equal("Schrauben", F.SNL.SelectedRows(0).Cells("SNL_SP1").Value)
+        Assert.True(File.Exists(Teile & "Schrauben_2.wmf") And File.Exists(Teile & "Schrauben_.txt"))
+        Assert.True(F.SNL.SelectedRows(0).Cells("SNL_SP1").ReadOnly)
+
+        Auslösen(F.PB1, "OnDoubleClick", EventArgs.Empty)
+        Auslösen(F.PB1, "OnClick", EventArgs.Empty)
+        Auslösen(F.PB1, "OnDoubleClick", EventArgs.Empty)
+        F.mnuTsOK1.PerformClick()
+        Assert.Empty(Directory.GetFiles(Teile, "Schrauben_1.*"))
+        Assert.DoesNotContain("insert", Umgebung.Gesendet(), StringComparison.OrdinalIgnoreCase)
+        Assert.True(F.Visible)
+
+        Reg.Schreiben("P_BS", "VerzeichnisListe", "Weg|" & Bib & "Weg\|")
+        F.Dispose()
+        F = Umgebung.Öffnen("P_BS")
+        Assert.True(F.SNL.Rows.Count = 0 And F.SC1.Panel1Collapsed And F.Visible)
+    End Sub
+
 End Class

@@ -31,7 +31,7 @@ Partial Class BuS
                 Case e.ColumnIndex <> 0
                     SNLRowEdit = Nothing
                     SVLRowEdit = Nothing
-                Case NamNeu Is Nothing
+                Case NamNeu = ""
                     SNLRowEdit.Cells("SNL_SP1").Value = NamAlt
                     SNLRowEdit = Nothing
                     SVLRowEdit = Nothing

@@ -21,8 +21,7 @@ Partial Class BuS
         mnuTsFix = New ToolStripButton("Fix") With {.Name = "mnuTsFix", .Alignment = ToolStripItemAlignment.Right, .CheckOnClick = True}
         mnuTsErw = New ToolStripButton("<>") With {.Name = "mnuTsErw", .Alignment = ToolStripItemAlignment.Right, .CheckOnClick = True}
         mnuStVideo = New ToolStripButton("Video") With {.Name = "mnuStVideo", .Alignment = ToolStripItemAlignment.Right}
-        mnuTS = New ToolStrip(New ToolStripItem() {mnuTsOK0, mnuTsOK1, mnuTsSVL, mnuTsSNL, mnuTsFehler, mnuTsAus, mnuTsHilf, mnuTsMin, mnuTsFix, mnuTsErw, mnuStVideo}) With {
-            .Name = "mnuTS", .Dock = DockStyle.Bottom, .GripStyle = ToolStripGripStyle.Hidden}
+        mnuTS = Leiste("mnuTS", DockStyle.Bottom, {mnuTsOK0, mnuTsOK1, mnuTsSVL, mnuTsSNL, mnuTsFehler, mnuTsAus, mnuTsHilf, mnuTsMin, mnuTsFix, mnuTsErw, mnuStVideo})
 
         'Bildliste
         mDIA_Einfügen = Knopf("mDIA_Einfügen", "Einfügen")
@@ -35,8 +34,7 @@ Partial Class BuS
         mDIA_TooltipsEin = Knopf("mDIA_TooltipsEin", "Infotext")
         mDIA_TooltipsEin.CheckOnClick = True
         mDIA_Hilfe = Knopf("mDIA_Hilfe", "?")
-        mDIA = New ToolStrip(New ToolStripItem() {mDIA_Einfügen, mDIA_Erstellen, mDIA_Öffnen, mDIA_Löschen, mDIA_Zoom, mDIA_VerschiebenEin, mDIA_TooltipsEin, mDIA_Hilfe}) With {
-            .Name = "mDIA", .Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        mDIA = Leiste("mDIA", DockStyle.Top, {mDIA_Einfügen, mDIA_Erstellen, mDIA_Öffnen, mDIA_Löschen, mDIA_Zoom, mDIA_VerschiebenEin, mDIA_TooltipsEin, mDIA_Hilfe})
         SLD = New TableLayoutPanel With {.Name = "SLD", .Dock = DockStyle.Fill, .ColumnCount = 8, .RowCount = 8}
         For n = 1 To 8
             SLD.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 12.5F))
@@ -69,8 +67,7 @@ Partial Class BuS
         mSVL_Hilfe = Knopf("mSVL_Hilfe", "?")
         mSVL_Auf = Knopf("mSVL_Auf", "Liste")
         mSVL_Auf.Alignment = ToolStripItemAlignment.Right
-        mSVL = New ToolStrip(New ToolStripItem() {mSVL_BibLad, mSVL_Hinzu, mSVL_Löschen, mSVL_Aktuell, mSVL_Öffnen, mSVL_Hilfe, mSVL_Auf}) With {
-            .Name = "mSVL", .Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        mSVL = Leiste("mSVL", DockStyle.Top, {mSVL_BibLad, mSVL_Hinzu, mSVL_Löschen, mSVL_Aktuell, mSVL_Öffnen, mSVL_Hilfe, mSVL_Auf})
         PanelSvl = New Panel With {.Name = "PanelSvl", .Dock = DockStyle.Top, .Height = 150}
         PanelSvl.Controls.Add(SVL)
         PanelSvl.Controls.Add(mSVL)
@@ -92,8 +89,7 @@ Partial Class BuS
         mSNL_Hilfe = Knopf("mSNL_Hilfe", "?")
         mSNL_Auf = Knopf("mSNL_Auf", "Optionen")
         mSNL_Auf.Alignment = ToolStripItemAlignment.Right
-        mSNL = New ToolStrip(New ToolStripItem() {mSNL_NeueSeite, mSNL_Umbenennen, mSNL_Löschen, mSNL_Hilfe, mSNL_Auf}) With {
-            .Name = "mSNL", .Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        mSNL = Leiste("mSNL", DockStyle.Top, {mSNL_NeueSeite, mSNL_Umbenennen, mSNL_Löschen, mSNL_Hilfe, mSNL_Auf})
         PanelSvn = New Panel With {.Name = "PanelSvn", .Dock = DockStyle.Fill}
         PanelSvn.Controls.Add(SNL)
         PanelSvn.Controls.Add(mSNL)
@@ -134,7 +130,7 @@ Partial Class BuS
         mnuTeHilfe = Knopf("mnuTeHilfe", "?")
         mnuTe_Auf = Knopf("mnuTe_Auf", "Eingabe")
         mnuTe_Auf.Alignment = ToolStripItemAlignment.Right
-        mEin = New ToolStrip(New ToolStripItem() {mnuTeHilfe, mnuTe_Auf}) With {.Name = "mEin", .Dock = DockStyle.Top, .GripStyle = ToolStripGripStyle.Hidden}
+        mEin = Leiste("mEin", DockStyle.Top, {mnuTeHilfe, mnuTe_Auf})
         PanelEin = New Panel With {.Name = "PanelEin", .Dock = DockStyle.Bottom, .Height = 260}
         PanelEin.Controls.AddRange(New Control() {PanelT1, PanelT4, PanelT3, PanelT2, mEin})
 
@@ -151,6 +147,12 @@ Partial Class BuS
         MaximizeBox = False
         Name = "BuS"
     End Sub
+
+    Private Function Leiste(Name As String, Lage As DockStyle, Teile As ToolStripItem()) As ToolStrip
+        Dim L As New ToolStrip With {.Name = Name, .Dock = Lage, .GripStyle = ToolStripGripStyle.Hidden}
+        L.Items.AddRange(Teile)
+        Return L
+    End Function
 
     Private Function Knopf(Name As String, Text As String) As ToolStripButton
         Return New ToolStripButton(Text) With {.Name = Name, .DisplayStyle = ToolStripItemDisplayStyle.Text}
@@ -179,10 +181,10 @@ Partial Class BuS
 
     ' Je eine Zeile Beschriftung und Feld, 24 Pixel hoch
     Private Function Feld(Name As String, Teile As Control()) As Panel
-        Dim P As New Panel With {.Name = Name, .Dock = DockStyle.Top, .Width = 250, .Height = Teile.Length \ 2 * 24 + 2}
+        Dim P As New Panel With {.Name = Name, .Dock = DockStyle.Top, .Width = 250, .Height = (Teile.Length \ 2) * 24 + 2}
         For n = 0 To Teile.Length - 1 Step 2
-            Teile(n).SetBounds(2, n \ 2 * 24 + 4, 95, 18)
-            Teile(n + 1).SetBounds(100, n \ 2 * 24 + 1, 146, 22)
+            Teile(n).SetBounds(2, (n \ 2) * 24 + 4, 95, 18)
+            Teile(n + 1).SetBounds(100, (n \ 2) * 24 + 1, 146, 22)
             Teile(n + 1).Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right
             P.Controls.Add(Teile(n))
             P.Controls.Add(Teile(n + 1))

@@ -20,7 +20,7 @@ Partial Friend Class BuS
         Dim PfadVorgabe As String = Reg.Lesen("Pfad", "Block")
 
         ' Defaults are written before any setting of this form is read further down.
-        Reg.Vorgabe(Key, "InfoEin", True)
+        Reg.Vorgabe("O_EI", "InfoEin", True)
         Reg.Vorgabe(Key, "L", 100)
         Reg.Vorgabe(Key, "T", 100)
         Reg.Vorgabe(Key, "Wmin", 500)
@@ -115,7 +115,6 @@ Partial Friend Class BuS
             mnuStVideo.Visible = False
         End If
 
-        DiaCursorAK()
         mDIA_VerschiebenEin.Checked = BilderVerschieben
         mDIA.Cursor = Cursors.Hand
 
@@ -187,6 +186,7 @@ Partial Friend Class BuS
         mDIA_TooltipsEin.Checked = CBool(Reg.Lesen("O_EI", "InfoEin"))
         BilderVerschieben = CBool(Reg.Lesen("O_EI", "BilderVerschieben"))
         mDIA_VerschiebenEin.Checked = BilderVerschieben
+        DiaCursorAK()
         mSVL.Cursor = Cursors.Hand
         mSNL.Cursor = Cursors.Hand
 
@@ -447,9 +447,8 @@ Partial Friend Class BuS
 
     Private Sub mDIA_Zoom_Click(sender As Object, e As EventArgs) Handles mDIA_Zoom.Click
         ZoomWmf.Show()
-        ' Image.FromFile keeps the .wmf open for as long as the image lives, and throws when the
-        ' file does not exist.
-        ZoomWmf.Bild.Image = Image.FromFile(DiaSelectObj.Tag & ".wmf")
+        ' A copy of the .wmf, so the file stays free for moving and deleting the block.
+        ZoomWmf.Bild.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(DiaSelectObj.Tag & ".wmf")))
         ZoomWmf.Bild.BackColor = DiaSelectObj.BackColor
     End Sub
 

@@ -14,6 +14,7 @@ Public Module Fenster
             Case "O_EI" : Frm = My.Forms.Einstellungen
             Case "V_AN" : Frm = My.Forms.Ansicht
             Case "V_OE" : Frm = My.Forms.ProjektVerwaltung
+            Case "P_BS" : Frm = My.Forms.BuS
             Case Else
                 MsgBox(Key)
                 Exit Sub

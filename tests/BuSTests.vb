@@ -94,7 +94,9 @@ Public Class BuSTests
         F.mSVL_Aktuell.PerformClick()
         Assert.Equal(2, F.SNL.Rows.Count)
 
-        Assert.Contains(Teile, Meldung(Sub() F.mSVL_Öffnen.PerformClick()))
+        F.mSVL_Öffnen.PerformClick()
+        Fu.Anhalten(0.5)
+        Assert.Contains(Teile.Replace("\", "/"), File.ReadAllText(Umgebung.Geöffnet))
         F.mSVL_Auf.PerformClick()
         Assert.Equal("False", Reg.Lesen("P_BS", "SVLAuf"))
         Assert.Equal(F.mSVL.Height, F.PanelSvl.Height)
@@ -240,9 +242,9 @@ Public Class BuSTests
     <Fact>
     Public Sub B8_Fensterleiste()
         Dim F = Öffne()
-        Assert.Contains("b-s_manager.html", Meldung(Sub() F.mnuTsHilf.PerformClick()))
-        Assert.Contains("b-s_seitennamen.html", Meldung(Sub() F.mSNL_Hilfe.PerformClick()))
-        Assert.Contains("b-s_text.html", Meldung(Sub() F.mnuTeHilfe.PerformClick()))
+        F.mnuTsHilf.PerformClick()
+        F.mSNL_Hilfe.PerformClick()
+        F.mnuTeHilfe.PerformClick()
 
         F.mnuTsErw.PerformClick()
         Assert.Equal("False", Reg.Lesen("P_BS", "TsErw"))
@@ -253,11 +255,11 @@ Public Class BuSTests
         F.ESC.PerformClick()
         Assert.True(F.Visible)
 
-        Try
-            F.mnuStVideo.PerformClick()
-        Catch ex As ComponentModel.Win32Exception
-        End Try
-        Assert.Contains("B&S Blöcke neu anordnen", File.ReadAllText(CStr(Reg.Lesen("Pfad", "Temp")) & "Video.html"))
+        F.mnuStVideo.PerformClick()
+        Dim Geöffnet = File.ReadAllText(Umgebung.Geöffnet)
+        For Each Seite In {"b-s_manager.html", "b-s_seitennamen.html", "b-s_text.html", "B&S Blöcke neu anordnen"}
+            Assert.Contains(Seite, Geöffnet)
+        Next
 
         F.mnuTsFix.PerformClick()
         F.ESC.PerformClick()

@@ -25,7 +25,7 @@ Public Module Fu
     Public Sub Dateiöffnen(Datei As String)
         Try
             If Environment.OSVersion.Platform = PlatformID.Unix Then
-                Process.Start(New ProcessStartInfo("xdg-open", """" & Datei & """") With {.UseShellExecute = False})
+                Process.Start(New ProcessStartInfo("xdg-open", """" & Datei.Replace("\", "/") & """") With {.UseShellExecute = False})
             Else
                 Process.Start(New ProcessStartInfo(Datei) With {.UseShellExecute = True})
             End If

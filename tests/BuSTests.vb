@@ -149,6 +149,7 @@ Public Class BuSTests
         Assert.Equal({"Sechskant M8", "Z-1", "Schraube", "DIN 933", "M8x20", "https://x.de", "T-9"},
                      {F.E_I.Text, F.E_ZeichnungNr.Text, F.E_Bezeichnung1.Text, F.E_Bezeichnung2.Text, F.E_TeileMaß.Text, F.E_URL.Text, CStr(F.E_ZeichnungNr.Tag)})
         Assert.Equal({13D, 8D, 20D}, {F.E_Höhe.Value, F.E_Breite.Value, F.E_Länge.Value})
+        Assert.Equal({Sp.PosListe(8), Sp.PosListe(7), Sp.PosListe(6)}, {F.ET_Höhe.Text, F.ET_Breite.Text, F.ET_Länge.Text})
         Assert.True(F.mDIA_Einfügen.Enabled And Not F.mDIA_Erstellen.Enabled)
 
         Assert.True(F.mDIA_TooltipsEin.Checked)

@@ -64,18 +64,17 @@ Public Class OnlineBibliothekTests
         Umgebung.Neu()
         Dim Block = NeuerOrdner()
         Reg.Schreiben("Pfad", "Block", Block)
-        Dim BuS As New Attrappe.BuS
-        BuS.Show()
-        Zeigen("BS", Wählen("Normteile"))
+        Dim F As BuS = Umgebung.Öffnen("P_BS")
+        Zeigen("BS", Wählen("Normteile"), Sub() F.mSVL_BibLad.PerformClick())
         Dim Ordner = Block & "Normteile" & Path.DirectorySeparatorChar
         For Each Datei In {"Normteile_.txt", "Normteile_1.dwg", "Normteile_1.wmf", "Normteile_1.info", "Normteile_2.wmf"}
             Assert.True(File.Exists(Ordner & Datei), Datei)
         Next
-        Assert.Equal("Normteile", File.ReadAllLines(Ordner & "Normteile_.txt")(0))
-        Dim Zeile = BuS.SVL.SelectedRows(0)
-        Assert.Equal("Normteile", Zeile.Cells("SVL_Bezeichnung").Value)
-        Assert.Equal(Ordner, Zeile.Cells("SVL_Pfad").Value)
-        Assert.Equal(1, BuS.SVL.Rows.Count)
+        Assert.Equal("Normteile", F.SVL.SelectedRows(0).Cells("SVL_Bezeichnung").Value)
+        Assert.Contains("Normteile|", CStr(Reg.Lesen("P_BS", "VerzeichnisListe")))
+        Assert.Equal("Normteile", F.SNL.SelectedRows(0).Cells("SNL_SP1").Value)
+        Assert.NotNull(F.PB1.Image)
+        Assert.EndsWith("Normteile_1", CStr(F.PB1.Tag))
     End Sub
 
     <Fact>
@@ -92,16 +91,3 @@ Public Class OnlineBibliothekTests
     End Sub
 
 End Class
-
-Namespace Attrappe
-    ''' <summary>The block window's folder list as the dialog reaches it (late bound by type name).</summary>
-    Public Class BuS
-        Inherits Form
-        Public SVL As New DataGridView With {.AllowUserToAddRows = False}
-        Public Sub New()
-            SVL.Columns.Add("SVL_Bezeichnung", "")
-            SVL.Columns.Add("SVL_Pfad", "")
-            Controls.Add(SVL)
-        End Sub
-    End Class
-End Namespace

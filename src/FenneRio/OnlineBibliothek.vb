@@ -81,25 +81,18 @@ Public Class OnlineBibliothek
     End Sub
 
     ''' <summary>
-    ''' Adds the folder as a selected row to the folder list SVL of the open block window (late bound,
-    ''' so this compiles without it); a path already listed is only selected. BuS saves the list.
+    ''' Adds the folder as a selected row to the folder list SVL of the block window; a path already
+    ''' listed is only selected. BuS saves the list and loads its pages when the dialog is closed.
     ''' </summary>
     Private Sub SvlZeileHinzu(Name As String, Pfad As String)
-        For Each F As Form In Application.OpenForms
-            If TypeName(F) <> "BuS" Then Continue For
-            Dim SVL As Object = CObj(F).SVL
-            Dim Zeile As Object = Nothing
-            For Each Z In SVL.Rows
-                If CStr(Z.Cells("SVL_Pfad").Value) = Pfad Then Zeile = Z
-            Next
-            If Zeile Is Nothing Then
-                Zeile = SVL.Rows(SVL.Rows.Add())
-                Zeile.Cells("SVL_Bezeichnung").Value = Name
-                Zeile.Cells("SVL_Pfad").Value = Pfad
-            End If
-            SVL.ClearSelection()
+        BuS.aktuall = False
+        With BuS.SVL
+            Dim Zeile = .Rows.Cast(Of DataGridViewRow).FirstOrDefault(Function(Z) CStr(Z.Cells("SVL_Pfad").Value) = Pfad)
+            If Zeile Is Nothing Then Zeile = .Rows(.Rows.Add(Name, Pfad, ""))
+            .ClearSelection()
             Zeile.Selected = True
-        Next
+        End With
+        BuS.aktuall = True
     End Sub
 
 End Class

@@ -111,12 +111,9 @@ Public Module Fu
         Return s
     End Function
 
-    ''' <summary>Which part-data fields are shown: each line whose Sp.PosListe text is not empty.</summary>
+    ''' <summary>The aliases of the part-data fields; none is set, so each label keeps its Sp.PosListe text.</summary>
     Public Sub LiWahlLesen()
-        ReDim PosDatenSteuerung.Zeile(8)
-        For i = 0 To 8
-            PosDatenSteuerung.Zeile(i).NamenAlias = Sp.PosListe(i)
-        Next
+        PosDatenSteuerung.Zeile = Enumerable.Repeat(New PosSpalte With {.NamenAlias = ""}, 9).ToArray()
     End Sub
 
     ''' <summary>

@@ -223,8 +223,9 @@ Public Class BuSTests
         F.ET_ZeichnungNrB.PerformClick()
         Assert.Equal("Neu|Z-4712|Lasche|blank|80x20x4|20|4|80|https://x.de|K-200|Kunde Nord 200", File.ReadAllText(Teile & "Schrauben_2.info"))
 
-        Dim Text = Meldung(Sub() F.E_URLB.PerformClick())
-        Assert.Equal("Fehler beim Aufruf einer Webseite", Text)
+        F.E_URLB.PerformClick()
+        Fu.Anhalten(0.5)
+        Assert.StartsWith("https://x.de", File.ReadAllText(Umgebung.Geöffnet))
 
         F.E_ZeichnungNr.Focus()
         Auslösen(F.E_ZeichnungNr, "OnKeyUp", New KeyEventArgs(Keys.Enter))

@@ -270,7 +270,7 @@ Partial Class BuS
 
     Private Sub E_URLB_Click(sender As Object, e As EventArgs) Handles E_URLB.Click
         Try
-            Diagnostics.Process.Start(E_URL.Text)
+            Fu.Dateiöffnen(E_URL.Text)
         Catch ex As Exception
             MsgBox("Fehler beim Aufruf einer Webseite", vbMsgBoxSetForeground, Text)
         End Try

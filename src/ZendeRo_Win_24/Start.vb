@@ -18,6 +18,8 @@ Public Module Start
         Reg.Vorgabe("Pfad", "Temp", Path.GetTempPath().TrimEnd(S) & S)
         Reg.Vorgabe("Pfad", "Block", Daten & "Block" & S)
         Reg.Vorgabe("Pfad", "PmDownload", Daten & "Download" & S)
+        Directory.CreateDirectory(Reg.Lesen("Pfad", "Block"))
+        Directory.CreateDirectory(Reg.Lesen("Pfad", "PmDownload"))
         Reg.Vorgabe("O_EI", "mTT", True)
         Reg.Vorgabe("Programm", "ProgArtWahl", 2)
         Reg.Vorgabe("O_MA", "Liste", "1:1|1:2|1:5|1:10|1:20|1:50|1:100|2:1|5:1|10:1")

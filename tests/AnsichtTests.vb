@@ -80,6 +80,7 @@ Public Class AnsichtTests
         Assert.True(F.AnsichtWahl3.Checked)
         Assert.False(F.AnsichtWahl10.Checked)
         Assert.Equal("3|7", Reg.Lesen("V_AN", "Wahl"))
+        Assert.True(F.AnsichtMasstab.DropDownWidth >= F.AnsichtMasstab.Width)
         F.AnsichtMasstab.SelectedItem = "1:5"
         Assert.Equal("1:5", Reg.Lesen("V_AN", "AnsichtMasstab"))
         F.AnsichtAnordungA.Checked = True
@@ -139,7 +140,11 @@ Public Class AnsichtTests
     Public Sub V5_GewählteAnsichtenNeuSkalieren()
         Umgebung.Neu()
         CAD.Starten()
+        Reg.Schreiben("V_AN", "TsErw", True)
         Dim F As Ansicht = Umgebung.Öffnen("V_AN")
+        ' Im erweiterten Fenster liegen Maßstab und Knopf im Bild, die Liste so breit wie ihr Feld.
+        Assert.True(F.OptionenMasstab.Top >= 0 And F.OptionenMasstab.Bottom < F.OptionenScale.Top)
+        Assert.True(F.OptionenMasstab.DropDownWidth >= F.OptionenMasstab.Width)
         F.OptionenMasstab.SelectedItem = "2:1"
         Assert.Equal("2:1", Reg.Lesen("V_AN", "OptionenMasstab"))
         F.OptionenScale.PerformClick()

@@ -66,6 +66,12 @@ Public Class EinstellungenTests
         Dim Menü As String = (Reg.Lesen("Pfad", "App") & "ZendeRo.cui").Replace("\", "/")
         Assert.Contains("SendCommand (command ""_CUILOAD"" """ & Menü & """)", Umgebung.Gesendet())
         Assert.Contains("_-TOOLBAR", Umgebung.Gesendet())
+        ' Das Menü liegt beim Programm: der Werkzeugkasten startet die Fenster über ihren Key.
+        Dim Inhalt = IO.File.ReadAllText(Menü)
+        Assert.Contains("<Name>ZendeRo</Name>", Inhalt)
+        For Each Key In {"V_OE", "P_BS", "V_AN", "Z_SR", "O_EI"}
+            Assert.Contains("""App.exe"") """ & Key & """)", Inhalt)
+        Next
         Assert.Equal(Sp.EI(38), F.Hinweis.Text)
     End Sub
 
@@ -91,6 +97,9 @@ Public Class EinstellungenTests
         Dim F = Öffnen()
         F.CAD_LSN_NZ_L.SelectedItem = "PN"
         F.CAD_LSN_3E_L.SelectedItem = "SY"
+        Assert.True(F.CAD_LSN_ME_L.Right <= F.CAD_LS.ClientSize.Width)     ' im Bild
+        F.CAD_LSN_ME_L.SelectedItem = "ZE"
+        Assert.Equal("ZE", Reg.Lesen("O_EI", "LSN_ME"))
         Assert.Equal("PN", Reg.Lesen("O_EI", "LSN_NZ"))
         Assert.Equal("SY", Reg.Lesen("O_EI", "LSN_3E"))
         CAD.Starten()

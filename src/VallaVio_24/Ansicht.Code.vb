@@ -27,8 +27,8 @@ Partial Public Class Ansicht
         Reg.Vorgabe(Key, "T", 0)
         Reg.Schreiben(Key, "Wmin", 415)
         Reg.Schreiben(Key, "Wmax", 705)
-        Reg.Schreiben(Key, "Hmin", 480)
-        Reg.Schreiben(Key, "Hmax", 480)
+        Reg.Schreiben(Key, "Hmin", Height)
+        Reg.Schreiben(Key, "Hmax", Height)
 
         Reg.Vorgabe(Key, "Basis", "VV")
         Reg.Vorgabe(Key, "Wahl", "7|10")

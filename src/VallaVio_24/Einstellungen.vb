@@ -8,10 +8,10 @@ Partial Friend Class Einstellungen
 
         Reg.Vorgabe(Key, "L", 0)
         Reg.Vorgabe(Key, "T", 0)
-        Reg.Schreiben(Key, "Wmin", 550)
-        Reg.Schreiben(Key, "Wmax", 550)
-        Reg.Schreiben(Key, "Hmin", 507)
-        Reg.Schreiben(Key, "Hmax", 507)
+        Reg.Schreiben(Key, "Wmin", Width)
+        Reg.Schreiben(Key, "Wmax", Width)
+        Reg.Schreiben(Key, "Hmin", Height)
+        Reg.Schreiben(Key, "Hmax", Height)
 
         Reg.Vorgabe(Key, "Tab", 0)
         Reg.Vorgabe(Key, "Sprache", "D")

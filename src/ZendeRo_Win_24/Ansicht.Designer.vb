@@ -349,7 +349,6 @@ Partial Class Ansicht
         Me.AnsichtMasstab.BackColor = System.Drawing.SystemColors.Window
         Me.AnsichtMasstab.Cursor = System.Windows.Forms.Cursors.Hand
         Me.AnsichtMasstab.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.AnsichtMasstab.DropDownWidth = 1
         Me.AnsichtMasstab.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.AnsichtMasstab.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.AnsichtMasstab.Location = New System.Drawing.Point(230, 323)
@@ -807,7 +806,6 @@ Partial Class Ansicht
         Me.SchnittMasstab.BackColor = System.Drawing.SystemColors.Window
         Me.SchnittMasstab.Cursor = System.Windows.Forms.Cursors.Hand
         Me.SchnittMasstab.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.SchnittMasstab.DropDownWidth = 1
         Me.SchnittMasstab.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.SchnittMasstab.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.SchnittMasstab.Location = New System.Drawing.Point(228, 323)
@@ -953,7 +951,6 @@ Partial Class Ansicht
         Me.DetailMasstab.BackColor = System.Drawing.SystemColors.Window
         Me.DetailMasstab.Cursor = System.Windows.Forms.Cursors.Hand
         Me.DetailMasstab.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.DetailMasstab.DropDownWidth = 1
         Me.DetailMasstab.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.DetailMasstab.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DetailMasstab.Location = New System.Drawing.Point(228, 291)
@@ -1374,7 +1371,6 @@ Partial Class Ansicht
         Me.OptionenMasstab.BackColor = System.Drawing.SystemColors.Window
         Me.OptionenMasstab.Cursor = System.Windows.Forms.Cursors.Hand
         Me.OptionenMasstab.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.OptionenMasstab.DropDownWidth = 1
         Me.OptionenMasstab.FlatStyle = System.Windows.Forms.FlatStyle.Flat
         Me.OptionenMasstab.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.OptionenMasstab.Location = New System.Drawing.Point(111, 23)

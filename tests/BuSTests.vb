@@ -115,6 +115,7 @@ Public Class BuSTests
 
         F.SNL.CurrentCell = F.SNL.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(0).Value = "Schrauben").Cells(0)
         F.mSNL_Umbenennen.PerformClick()
+        Auslösen(F.mSNL, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
         F.SNL.EditingControl.Text = "Bolzen"
         F.SNL.EndEdit()
         Assert.True(File.Exists(Teile & "Bolzen_2.wmf") And File.Exists(Teile & "Bolzen_2.info") And File.Exists(Teile & "Bolzen_.txt"))
@@ -186,6 +187,10 @@ Public Class BuSTests
         Assert.Contains("BMINSERT", Umgebung.Gesendet())
         Assert.Contains(Bib & "Teile/Schrauben_2.dwg", Umgebung.Gesendet())
         Assert.Contains("T-9", Umgebung.Gesendet())
+        Using New Threading.Timer(Sub(x) Definitionen.LISP_ABBRUCH = True, Nothing, 5000, -1)
+            F.mnuTsOK1.PerformClick()
+        End Using
+        Assert.Equal(2, Anzahl(Umgebung.Gesendet(), "(PM_3D_BMINSERT)"))
 
         Programm.ProgArtWahl = 0
         F.mnuTsOK1.PerformClick()
@@ -215,7 +220,9 @@ Public Class BuSTests
     <Fact>
     Public Sub B7_InfoUndTeiledatenBearbeiten()
         Dim F = Öffne()
-        F.E_I.Text = "Neu"
+        F.E_I.Text = "Neu" & Environment.NewLine
+        F.E_I.Select(F.E_I.TextLength, 0)
+        Auslösen(F.E_I, "OnKeyUp", New KeyEventArgs(Keys.Enter))
         F.E_Länge.Value = 25.5D
         Assert.Equal("Neu|Z-1|Schraube|DIN 933|M8x20|8|13|25,5|https://x.de|T-9|", File.ReadAllText(Teile & "Schrauben_2.info"))
 

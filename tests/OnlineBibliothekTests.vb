@@ -64,6 +64,8 @@ Public Class OnlineBibliothekTests
         Umgebung.Neu()
         Dim Block = NeuerOrdner()
         Reg.Schreiben("Pfad", "Block", Block)
+        Directory.CreateDirectory(Block & "Zubehör")
+        Reg.Schreiben("P_BS", "VerzeichnisListe", "Zubehör|" & Block & "Zubehör\|")
         Dim F As BuS = Umgebung.Öffnen("P_BS")
         Zeigen("BS", Wählen("Normteile"), Sub() F.mSVL_BibLad.PerformClick())
         Dim Ordner = Block & "Normteile" & Path.DirectorySeparatorChar
@@ -75,6 +77,8 @@ Public Class OnlineBibliothekTests
         Assert.Equal("Normteile", F.SNL.SelectedRows(0).Cells("SNL_SP1").Value)
         Assert.NotNull(F.PB1.Image)
         Assert.EndsWith("Normteile_1", CStr(F.PB1.Tag))
+        Zeigen("BS", Wählen("Normteile"), Sub() F.mSVL_BibLad.PerformClick())
+        Assert.Equal({"Normteile", "Zubehör"}, F.SVL.Rows.Cast(Of DataGridViewRow).Select(Function(R) CStr(R.Cells("SVL_Bezeichnung").Value)))
     End Sub
 
     <Fact>

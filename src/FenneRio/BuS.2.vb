@@ -52,6 +52,7 @@ Partial Class BuS
         ' ShowDialog blocks until the library closes, so saving and the layout refresh see its
         ' result.
         OnlineBibliothek.ShowDialog()
+        SVL_ListeAK(False)
         SVL_EinträgeSichern()
         If SVL_ListeAK(True) Then If SNL_ListeAK() Then DIA_ListeAk(-1)
         AnzeigeAK()
@@ -183,9 +184,13 @@ Partial Class BuS
         SC1.SplitterDistance = Reg.Lesen(Key, "Wmax") - b
         Reg.Schreiben(Key, "Wmin", SC1.SplitterDistance)
     End Sub
-    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove, mnuTsOK1.MouseMove, mnuStVideo.MouseMove, SVL.MouseMove, mDIA.MouseMove, mSNL.MouseMove, mSVL.MouseMove
+    Private Sub FormVordergrund(sender As Object, e As EventArgs) Handles Me.MouseMove, mnuTS.MouseMove, mnuTsFix.MouseMove, mnuTsAus.MouseMove, mnuTsHilf.MouseMove, mnuTsMin.MouseMove, mnuTsOK0.MouseMove, mDIA_Einfügen.MouseMove, mDIA_Öffnen.MouseMove, mDIA_Erstellen.MouseMove, mDIA_Löschen.MouseMove, mDIA_Zoom.MouseMove, mDIA_Hilfe.MouseMove, mDIA_VerschiebenEin.MouseMove, mDIA_TooltipsEin.MouseMove, mSVL_BibLad.MouseMove, mSVL_Hinzu.MouseMove, mSVL_Löschen.MouseMove, mSVL_Aktuell.MouseMove, mSVL_Hilfe.MouseMove, mSVL_Öffnen.MouseMove, mnuTsOK1.MouseMove, mnuStVideo.MouseMove, SVL.MouseMove, mDIA.MouseMove, mSVL.MouseMove
         ' Any open cell edit in SNL is committed before the window is brought to the front.
         SNL.EndEdit()
+        Fenster.InVordergrund(Me, ContainsFocus)
+    End Sub
+    ' Umbenennen sits on mSNL: the page-name edit it begins stays open.
+    Private Sub mSNL_MouseMove(sender As Object, e As EventArgs) Handles mSNL.MouseMove
         Fenster.InVordergrund(Me, ContainsFocus)
     End Sub
 

@@ -60,7 +60,7 @@ Public Class OnlineBibliothek
         If CStr(Reg.Lesen("OB", "Programm")) = "BS" Then
             Ziel = Reg.Lesen("Pfad", "Block") & Name & S
             Kopieren(Adresse() & Name, Ziel)
-            SvlZeileHinzu(Name, Ziel)
+            SvlZeileHinzu(Name, Ziel.TrimEnd(S) & "\")
         Else
             Ziel = Reg.Lesen("Pfad", "PmDownload") & Name & S
             Kopieren(Adresse() & Name, Ziel)

@@ -200,21 +200,20 @@ Partial Public Class Block
             CAD.LispCodeStart(com, "(PM_3D_BMINSERT)", True, False, True, False)
 
             Try
-                Dim Element As Object = CAD.Bereich.item(CAD.LetztesElementIndex - 1)
-                If Element IsNot Nothing Then
-
-                    If ZeichData IsNot Nothing Then CAD.ASK_ZeichNrSchreiben(Element, ZeichData)
-                    If ZahnData IsNot Nothing Then CAD.ASK_ZahnradInfoSchreiben(Element, ZahnData)
-
-                    If TeileNr <> "" Then CAD.ASK_TeileNrSchreiben(Element, TeileNr, TeileMaß, 0, 0, 0)
-
-                End If
-
-                ' Equal start and end markers end the loop without localizing. Otherwise the last
-                ' entity is localized if Lokalisieren is set.
+                ' Equal start and end markers (nothing added) end the loop. Otherwise the last
+                ' entity, the one inserted, gets the data and is localized if Lokalisieren is set.
                 If Definitionen.LISP_BMINSERT_ANFANG = Definitionen.LISP_BMINSERT_ENDE Then
                     Definitionen.LISP_ABBRUCH = True
                 Else
+                    Dim Element As Object = CAD.Bereich.item(CAD.LetztesElementIndex - 1)
+                    If Element IsNot Nothing Then
+
+                        If ZeichData IsNot Nothing Then CAD.ASK_ZeichNrSchreiben(Element, ZeichData)
+                        If ZahnData IsNot Nothing Then CAD.ASK_ZahnradInfoSchreiben(Element, ZahnData)
+
+                        If TeileNr <> "" Then CAD.ASK_TeileNrSchreiben(Element, TeileNr, TeileMaß, 0, 0, 0)
+
+                    End If
                     If Lokalisieren Then
                         com = "(defun PM_3D_Einfuegen()(command""_bmlocalize""(entlast)""""))"
                         CAD.LispCodeStart(com, "(PM_3D_Einfuegen)", False, False, True, False)

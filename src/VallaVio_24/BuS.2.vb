@@ -167,8 +167,8 @@ Partial Class BuS
         If e.KeyValue = 13 And e.Control = False Then
             Select Case sender.name
                 Case "E_I"
-                    ' Undo reverts the last edit in E_I before focus moves on.
-                    E_I.Undo()
+                    ' The line break Enter typed before the caret is taken out before focus moves on.
+                    E_I.Text = E_I.Text.Remove(E_I.SelectionStart - Environment.NewLine.Length, Environment.NewLine.Length)
                     If E_ZeichnungNr.Visible Then
                         E_ZeichnungNr.Select(0, 1000)
                         E_ZeichnungNr.Select()

@@ -121,6 +121,7 @@ Public Class BuSTests
         Assert.True(File.Exists(Teile & "Bolzen_2.wmf") And File.Exists(Teile & "Bolzen_2.info") And File.Exists(Teile & "Bolzen_.txt"))
         Assert.False(File.Exists(Teile & "Schrauben_2.dwg"))
         Assert.EndsWith("|Bolzen", CStr(Reg.Lesen("P_BS", "VerzeichnisListe")))
+        Assert.Equal(Teile & "Bolzen_2", F.PB2.Tag)
 
         F.SNL.CurrentCell = F.SNL.SelectedRows(0).Cells("SNL_SP3")
         F.SNL.SelectedRows(0).Cells("SNL_SP3").Value = "2"

@@ -61,6 +61,7 @@ Partial Class BuS
                     SNLRowEdit.Cells("SNL_SP1").Value = NamNeu
                     SVLRowEdit.Cells("SVL_SNgewählt").Value = NamNeu
                     SVL_EinträgeSichern()
+                    DIA_ListeAk(-1)
 
                     SNLRowEdit = Nothing
                     SVLRowEdit = Nothing

@@ -3,8 +3,16 @@ Imports System.Linq
 Imports System.Reflection
 
 Public Class ProjektVerwaltungTests
+    Implements IDisposable
 
     Private Wurzel As String
+
+    ''' <summary>Nach jedem Test endet die Ordnerüberwachung (der Benutzer hat nur 128 inotify-Instanzen).</summary>
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F In Application.OpenForms.OfType(Of ProjektVerwaltung)
+            F.NetzwerkEvents(False)
+        Next
+    End Sub
 
     ''' <summary>Projektpfad mit Alpha (Welle, Achse; Datendatei; Vorschau von Welle), Alpha\Ebene1 und Beta; das Fenster auf Alpha.</summary>
     Private Function Öffnen(Optional Punkte As String = "") As ProjektVerwaltung
@@ -287,6 +295,140 @@ Public Class ProjektVerwaltungTests
         Assert.Contains("Antriebswelle ¦ Z-100 ¦", Log)
         Assert.Contains("SetVariable ATTREQ 1", Log)
         Assert.True(F.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub P9_KonstruktionselementHinzuLösenAktualisieren()
+        ' Welle mit einer Positionsnummer 1 (ohne Daten) und ihrer Stückliste Welle.csv
+        Dim F = Öffnen()
+        Dim Leer = "1001=ASK_POSNR|1000=1" & String.Concat(Enumerable.Repeat("|1000=0", 18))
+        Zeichnung("Alpha/Welle.dwg", String.Join(vbTab, {"ENT", "M", "MULTILEADER", "0", "", "0,0,0", "0", "0", Leer}))
+        File.WriteAllText(Datei("Alpha/Welle.csv"), """1"";Antriebswelle¦Z-100¦Rohteil;2;10,5;7,85;82,4;C45;;geprüft")
+        CAD.Starten()
+        CAD.DocOpen(Datei("Alpha/Welle.dwg"))
+        F.L1_Ts_KonstruktionsElementHinzu.PerformClick()
+        F.L1_Ts_Lösen.PerformClick()
+        F.L1_Ts_KonstruktionsElementAktualisieren.PerformClick()
+        Dim Log = Umgebung.Gesendet()
+        For Each Befehl In {"(PM_PV_KonstruktionsHinzu)", "_bmopen", "_bmDissolve", "_bmMech"" ""Welle", "_bmupdate"}
+            Assert.Contains(Befehl, Log)
+        Next
+        Assert.True(F.Visible)
+        Dim P = CAD.ASK_PosNrLesen(Definitionen.BCadObj.ActiveDocument.ModelSpace.Item(0))
+        Assert.Equal({"Antriebswelle", "Z-100", "Rohteil", "C45", "geprüft"}, {P.Bezeichnung1, P.ZeichnungNr, P.Bezeichnung2, P.Material, P.Bemerkung})
+        Assert.Equal({2, 10.5, 7.85, 82.4}, {P.Stückzahl, P.Volumen, P.Dichte, P.Gewicht})
+    End Sub
+
+    <Fact>
+    Public Sub P10_DreiDDruckOhneUndMitDruckerprogramm()
+        Dim F = Öffnen()
+        CAD.Starten()
+        Klick(F, 1)
+        ' ohne Programm: Optionen öffnen mit Meldung, nichts exportiert
+        Dialoge(Antwort(DialogResult.OK))
+        F.L1_Ts_3dDruck.PerformClick()
+        Assert.True(F.mnuTsErw.Checked)
+        Assert.False(F.SC1.Panel2Collapsed)
+        Assert.DoesNotContain("_STLOUT", Umgebung.Gesendet())
+        ' "..." liegt frei neben dem Text und setzt das Programm (hier ein Skript, das seinen Aufruf schreibt)
+        Assert.False(F.OP_Programm_3dDruckerT.Bounds.IntersectsWith(F.OP_Programm_3dDruckerV.Bounds))
+        Dim Programm = Datei("drucker.sh")
+        File.WriteAllText(Programm, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Programm & ".txt" & vbLf)
+        Shell("chmod +x " & Programm, AppWinStyle.Hide, True)
+        Dialoge(Sub(D)
+                    D.Controls.OfType(Of ComboBox).First(Function(C) C.Text = "").Text = Programm
+                    CType(D.AcceptButton, Button).PerformClick()
+                End Sub)
+        Umgebung.Klick(F.OP_Programm_3dDruckerV)
+        Assert.Equal(Programm, Reg.Lesen("V_OE", "Pfad3dDruck"))
+        F.L1_Ts_3dDruck.PerformClick()
+        Assert.Contains("_STLOUT", Umgebung.Gesendet())
+        Assert.Equal(Datei("Alpha/Welle.dwg.stl"), File.ReadAllText(Programm & ".txt").Trim)
+        Assert.True(F.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub P11_VorschauErstellenZoomenLöschen()
+        Dim F = Öffnen()
+        Klick(F, 0)
+        F.L1_Ts_Öffnen.PerformClick()
+        Klick(F, 1)
+        F.TS_VSB_Erstellen.PerformClick()
+        Assert.Contains("(command ""_pngout"" """ & Datei("Alpha/Achse.wmf") & """)", Umgebung.Gesendet())
+        Assert.Equal("0", F.L1_AktuellePosition)
+        Assert.NotNull(F.VorSchauBild.Image)
+        Umgebung.Klick(F.VorSchauBild)
+        Assert.NotNull(Application.OpenForms.OfType(Of ZoomWmf).Single(Function(Z) Z.Visible).Bild.Image)
+        F.TS_VSB_Löschen.PerformClick()
+        Assert.False(File.Exists(Datei("Alpha/Achse.wmf")))
+        Assert.Null(F.VorSchauBild.Image)
+    End Sub
+
+    <Fact>
+    Public Sub P12_Optionen()
+        Dim F = Öffnen()
+        CAD.Starten()
+        F.L1.Columns("L1_CadWerkstoff").Visible = False
+        Umgebung.Klick(F.OP_AlleSpaltenEin)
+        Assert.True(F.L1.Columns("L1_CadWerkstoff").Visible)
+        Dialoge(Antwort(DialogResult.Yes))
+        Umgebung.Klick(F.OP_DatenBankNeu)
+        Assert.DoesNotContain("C45", File.ReadAllText(Datei("Alpha/" & ProjektVerwaltung.DatenDatei)))
+        Umgebung.Klick(F.OP_Einstellungen)
+        Assert.True(Application.OpenForms.OfType(Of Einstellungen).Single.Visible)
+        Umgebung.Klick(F.OP_ProjektPfadÖffnen)
+        Fu.Anhalten(0.5)
+        Assert.StartsWith(Datei("Alpha/"), File.ReadAllText(Umgebung.Geöffnet))
+        ' Vorschau aus: Baum bleibt; auch Baum aus: die ganze linke Seite zu
+        F.OP_BildEin.Checked = False
+        Assert.Equal("False", Reg.Lesen("V_OE", "OpBild"))
+        Assert.True(F.SC3.Panel1Collapsed)
+        Assert.False(F.SC2.Panel1Collapsed)
+        F.OP_VerzeichnissEin.Checked = False
+        Assert.True(F.SC2.Panel1Collapsed)
+        F.XDWGFADECTL.Value = 50
+        Assert.Contains("SetVariable XDWGFADECTL 50", Umgebung.Gesendet())
+    End Sub
+
+    <Fact>
+    Public Sub P13_ListeBaumVorschauFolgenDenOrdnern()
+        Dim F = Öffnen()
+        Klick(F, 1)
+        File.Delete(Datei("Alpha/Welle.wmf"))
+        Warten(Function() F.VorSchauBild.Image Is Nothing)
+        Assert.Null(F.VorSchauBild.Image)
+        Directory.CreateDirectory(Datei("Gamma"))
+        Warten(Function() F.L0.Nodes.Count = 3)
+        Assert.Equal("Gamma", F.L0.Nodes(2).Text)
+        File.Delete(Datei("Alpha/Achse.dwg"))
+        Warten(Function() F.L1.Rows.Count = 1)
+        Assert.Equal("Welle", Namen(F))
+        Zeichnung("Alpha/Welle.dwl")
+        Warten(Function() F.L1.Rows(0).Cells("L1_S").Tag = 2)
+        Assert.Equal(2, F.L1.Rows(0).Cells("L1_S").Tag)
+    End Sub
+
+    <Fact>
+    Public Sub P14_Fensterleiste()
+        Dim F = Öffnen()
+        F.mnuTsErw.PerformClick()
+        Assert.Equal("True", Reg.Lesen("V_OE", "TsErw"))
+        Assert.Equal(CInt(Reg.Lesen("V_OE", "Wmax")), F.Width)
+        F.mnuTsHilf.PerformClick()
+        F.mnuStVideo.PerformClick()
+        Dim Geöffnet = File.ReadAllText(Umgebung.Geöffnet)
+        Assert.Contains("baugruppen-konstruktion.html", Geöffnet)
+        Assert.Contains("Video.html", Geöffnet)
+        F.mnuTsFix.PerformClick()
+        F.ESC.PerformClick()
+        Assert.True(F.Visible)
+        F.mnuTsFix.PerformClick()
+        F.ESC.PerformClick()
+        Assert.True(F.IsDisposed)
+        F = Umgebung.Öffnen("V_OE")
+        Assert.True(F.mnuTsErw.Checked)
+        F.mnuTsAus.PerformClick()
+        Assert.True(F.IsDisposed)
     End Sub
 
     '---------------------------------------------------------------- Regeln und Fehlerwege

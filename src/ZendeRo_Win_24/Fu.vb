@@ -46,7 +46,7 @@ Public Module Fu
     ''' <summary>Shows the picture file named by Tag enlarged in the zoom window.</summary>
     Public Sub ZoomBildAnzeigen(Tag As Object, Farbe As Color, Besitzer As Form)
         If Tag Is Nothing OrElse Not IO.File.Exists(Tag.ToString) Then Exit Sub
-        ZoomWmf.Bild.Image = Image.FromFile(Tag.ToString)
+        ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Tag.ToString)))
         ZoomWmf.BackColor = Farbe
         ZoomWmf.Show(Besitzer)
     End Sub

@@ -906,7 +906,7 @@ Partial Class ProjektVerwaltung
         Me.OP_Programm_3dDruckerT.Location = New System.Drawing.Point(7, 325)
         Me.OP_Programm_3dDruckerT.Name = "OP_Programm_3dDruckerT"
         Me.OP_Programm_3dDruckerT.Padding = New System.Windows.Forms.Padding(5, 0, 0, 0)
-        Me.OP_Programm_3dDruckerT.Size = New System.Drawing.Size(338, 20)
+        Me.OP_Programm_3dDruckerT.Size = New System.Drawing.Size(316, 20)
         Me.OP_Programm_3dDruckerT.TabIndex = 107
         Me.OP_Programm_3dDruckerT.Text = "OP_Programm_3dDruckerT"
         Me.OP_Programm_3dDruckerT.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

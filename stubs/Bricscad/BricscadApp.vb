@@ -170,7 +170,7 @@ Namespace BricscadApp
                 Catch ex As COMException
                     Variablen("CMDACTIVE") = CShort(1)
                 End Try
-            ElseIf Command.IndexOf("WMFOUT", StringComparison.OrdinalIgnoreCase) >= 0 Then
+            Else
                 Vorschau.Schreiben(Command)
             End If
         End Sub
@@ -381,13 +381,15 @@ Namespace BricscadApp
         End Function
     End Module
 
-    ''' <summary>WMFOUT: schreibt an den ersten "....wmf"-Pfad des Befehls ein leeres Metafile (kein Bild der Objekte).</summary>
+    ''' <summary>WMFOUT/PNGOUT: schreibt an den ersten Pfad nach dem Befehl ein leeres Metafile bzw. PNG (kein Bild der Objekte).</summary>
     Friend Module Vorschau
         Private ReadOnly Leer As Byte() = {&HD7, &HCD, &HC6, &H9A, &H0, &H0, &H0, &H0, &H0, &H0, &HE8, &H3, &HE8, &H3, &HA0, &H5, &H0, &H0, &H0, &H0, &HB1, &H52, &H1, &H0, &H9, &H0, &H0, &H3, &HC, &H0, &H0, &H0, &H0, &H0, &H3, &H0, &H0, &H0, &H0, &H0, &H3, &H0, &H0, &H0, &H0, &H0}
 
+        Private ReadOnly LeerPng As Byte() = Convert.FromBase64String("iVBORw0KGgoAAAANSUhEUgAAAAEAAAABCAAAAAA6fptVAAAACklEQVR4nGP4DwABAQEAsTj2FAAAAABJRU5ErkJggg==")
+
         Sub Schreiben(Befehl As String)
-            Dim M = Text.RegularExpressions.Regex.Match(Befehl, """([^""]+\.wmf)""", Text.RegularExpressions.RegexOptions.IgnoreCase)
-            If M.Success Then File.WriteAllBytes(M.Groups(1).Value, Leer)
+            Dim M = Text.RegularExpressions.Regex.Match(Befehl, "(WMF|PNG)OUT""\s*""([^""]+)""", Text.RegularExpressions.RegexOptions.IgnoreCase)
+            If M.Success Then File.WriteAllBytes(M.Groups(2).Value, If(M.Groups(1).Value.ToUpper = "PNG", LeerPng, Leer))
         End Sub
     End Module
 

@@ -413,7 +413,7 @@ Public Class ProjektVerwaltungTests
         Dim F = Öffnen()
         F.mnuTsErw.PerformClick()
         Assert.Equal("True", Reg.Lesen("V_OE", "TsErw"))
-        Assert.Equal(CInt(Reg.Lesen("V_OE", "Wmax")), F.Width)
+        Assert.Equal(New Size(1070, 530), F.Size)                   ' Wmax, Hmax
         F.mnuTsHilf.PerformClick()
         F.mnuStVideo.PerformClick()
         Dim Geöffnet = File.ReadAllText(Umgebung.Geöffnet)

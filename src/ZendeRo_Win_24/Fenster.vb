@@ -31,8 +31,8 @@ Public Module Fenster
         Dim T As Integer = CInt(If(Reg.Lesen(Key, "T"), 0))
         Dim Schirm As Rectangle = Screen.PrimaryScreen.WorkingArea
         Frm.StartPosition = FormStartPosition.Manual
-        Frm.Width = CInt(Reg.Lesen(Key, If(Erw, "Wmax", "Wmin")))
-        Frm.Height = CInt(Reg.Lesen(Key, If(Erw, "Hmax", "Hmin")))
+        ' Width and height at once: a Resize between the two stored the old height.
+        Frm.Size = New Size(CInt(Reg.Lesen(Key, If(Erw, "Wmax", "Wmin"))), CInt(Reg.Lesen(Key, If(Erw, "Hmax", "Hmin"))))
         Frm.Location = New Point(Math.Max(Schirm.Left, Math.Min(L, Schirm.Right - Frm.Width)),
                                  Math.Max(Schirm.Top, Math.Min(T, Schirm.Bottom - Frm.Height)))
         Frm.TopMost = CBool(If(Reg.Lesen(Key, "TsFix"), False))

@@ -122,6 +122,7 @@ Public Class BuSTests
         Assert.False(File.Exists(Teile & "Schrauben_2.dwg"))
         Assert.EndsWith("|Bolzen", CStr(Reg.Lesen("P_BS", "VerzeichnisListe")))
         Assert.Equal(Teile & "Bolzen_2", F.PB2.Tag)
+        Assert.Equal(F.SNL.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(0).Value), F.mnuTsSNL.Items.Cast(Of Object))
 
         F.SNL.CurrentCell = F.SNL.SelectedRows(0).Cells("SNL_SP3")
         F.SNL.SelectedRows(0).Cells("SNL_SP3").Value = "2"
@@ -135,6 +136,18 @@ Public Class BuSTests
         Assert.Contains("(Bolzen)", Meldung(Sub() F.mSNL_Löschen.PerformClick(), DialogResult.Yes))
         Assert.Empty(Directory.GetFiles(Teile, "Bolzen_*"))
         Assert.Equal(2, F.SNL.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub B3_SeiteInDerLeisteGewählt()
+        Dim F = Öffne()
+        File.WriteAllLines(Teile & "Muttern_.txt", {"Muttern", "frei", "4", "4", "0", "frei", "2", "PB1"})
+        F.mSVL_Aktuell.PerformClick()
+        For Each Seite In {"Schrauben", "Muttern", "Schrauben"}
+            F.mnuTsSNL.SelectedItem = Seite
+            Assert.Equal(Seite, F.SNL.SelectedRows(0).Cells("SNL_SP1").Value)
+            Assert.EndsWith("|" & Seite, CStr(Reg.Lesen("P_BS", "VerzeichnisListe")))
+        Next
     End Sub
 
     <Fact>

@@ -165,6 +165,18 @@ Public Class EinstellungenTests
         Assert.Equal("6", Reg.Lesen("O_EI", "VaAbBemBem"))
     End Sub
 
+    <Fact>
+    Public Sub E8_InfotexteUndWerkzeugkastenGespeichert()
+        Umgebung.Neu()
+        Dim F = Öffnen()
+        Umgebung.Klick(F.Sprache_TT)
+        Umgebung.Klick(F.CAD_EinstellungenMenüWerkzeug)
+        Assert.Equal("False", Reg.Lesen("O_EI", "mTT"))
+        Assert.False(CType(Umgebung.Öffnen("Z_SR"), Schraffur).TT.Active)
+        F.Close()
+        Assert.True(Öffnen().CAD_EinstellungenMenüWerkzeug.Checked)
+    End Sub
+
     ' Regeln und Fehlerwege, auf denen die Aufgaben ruhen
 
     <Fact>

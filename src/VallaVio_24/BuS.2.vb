@@ -60,6 +60,7 @@ Partial Class BuS
                     Next
                     SNLRowEdit.Cells("SNL_SP1").Value = NamNeu
                     SVLRowEdit.Cells("SVL_SNgewählt").Value = NamNeu
+                    mnuTsSNL.Items(SNLRowEdit.Index) = NamNeu
                     SVL_EinträgeSichern()
                     DIA_ListeAk(-1)
 
@@ -522,6 +523,7 @@ Partial Class BuS
         If aktuall Then
             For n = 0 To SNL.Rows.Count - 1
                 If SNL.Rows(n).Cells("SNL_SP1").Value = sender.text Then
+                    SNL.ClearSelection()
                     SNL.Rows(n).Selected = True
                     Exit For
                 End If

@@ -247,6 +247,14 @@ Partial Friend Class Einstellungen
         If aktuall Then Reg.Schreiben(Key, "VaMlÜs", VaMlÜs.Value)
     End Sub
 
+    Private Sub Sprache_TT_CheckedChanged(sender As Object, e As EventArgs) Handles Sprache_TT.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, "mTT", Sprache_TT.Checked)
+    End Sub
+
+    Private Sub CAD_EinstellungenMenüWerkzeug_CheckedChanged(sender As Object, e As EventArgs) Handles CAD_EinstellungenMenüWerkzeug.CheckedChanged
+        If aktuall Then Reg.Schreiben(Key, "MenüWerkzeug", CAD_EinstellungenMenüWerkzeug.Checked)
+    End Sub
+
     Private Sub VaRegZurück_Click(sender As Object, e As EventArgs) Handles VaRegZurück.Click
 
         If FehlerAnzeige(Sp.EI(40), "FJN", "", Me, 410, 170, ContentAlignment.MiddleCenter) = DialogResult.Yes Then

@@ -339,7 +339,7 @@ Partial Class Schraffur
         Me.SkizzenFaktor.Name = "SkizzenFaktor"
         Me.SkizzenFaktor.Size = New System.Drawing.Size(203, 16)
         Me.SkizzenFaktor.TabIndex = 37
-        Me.SkizzenFaktor.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.SkizzenFaktor.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.SkizzenFaktor.Value = New Decimal(New Integer() {5, 0, 0, 65536})
         '
         'SkizzenFaktor_T
@@ -367,7 +367,7 @@ Partial Class Schraffur
         Me.Abstand.Name = "Abstand"
         Me.Abstand.Size = New System.Drawing.Size(203, 16)
         Me.Abstand.TabIndex = 34
-        Me.Abstand.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Abstand.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.Abstand.Value = New Decimal(New Integer() {5, 0, 0, 65536})
         '
         'Abstand_T
@@ -393,7 +393,7 @@ Partial Class Schraffur
         Me.Winkel.Name = "Winkel"
         Me.Winkel.Size = New System.Drawing.Size(203, 16)
         Me.Winkel.TabIndex = 31
-        Me.Winkel.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.Winkel.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         '
         'Winkel_T
         '

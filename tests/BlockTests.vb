@@ -29,4 +29,12 @@ Public Class BlockTests
         Assert.Empty(IO.Directory.GetFiles(Reg.Lesen("Pfad", "Temp"), "Zylinderschraube*.dwg"))
     End Sub
 
+    <Fact>
+    Public Sub Einfügen3dSolid_MaßstabMitDezimalpunkt()
+        Umgebung.Neu()
+        Zeichnung()
+        Block.Einfügen3dSolid(CAD.AuswahlSatzErstellen(1, 2), Skalierung:=1.5)
+        Assert.Contains("PAUSE 1.5 1.5 0 )", Umgebung.Gesendet())
+    End Sub
+
 End Class

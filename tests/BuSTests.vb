@@ -31,13 +31,14 @@ Public Class BuSTests
     End Sub
 
     ' Runs Aktion and gives the text of the message box or dialog it opens (answered with Antwort).
-    Private Shared Function Meldung(Aktion As Action, Optional Antwort As DialogResult = DialogResult.OK) As String
+    Private Shared Function Meldung(Aktion As Action, Optional Antwort As DialogResult = DialogResult.OK, Optional Anzahl As Integer = 1) As String
         Dim Text As String = Nothing
         Dim T As New Timer With {.Interval = 50}
         AddHandler T.Tick, Sub()
-                               Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(M) M.Modal)
+                               Dim D = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(M) M.Modal And M.DialogResult = DialogResult.None)
                                If D Is Nothing Then Exit Sub
-                               T.Stop()
+                               Anzahl -= 1
+                               If Anzahl = 0 Then T.Stop()
                                Text = D.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(D)
                                D.DialogResult = Antwort
                            End Sub
@@ -113,6 +114,9 @@ Public Class BuSTests
         F.mSNL_NeueSeite.PerformClick()
         Assert.True(File.Exists(Teile & "Neu-0001_.txt"))
 
+        ' Files of the pages "Schrauben_M8" and "Bolzen_M8" stay through the rename and the delete
+        File.WriteAllText(Teile & "Schrauben_M8_1.dwg", "")
+        File.WriteAllText(Teile & "Bolzen_M8_1.dwg", "")
         F.SNL.CurrentCell = F.SNL.Rows.Cast(Of DataGridViewRow).First(Function(R) R.Cells(0).Value = "Schrauben").Cells(0)
         F.mSNL_Umbenennen.PerformClick()
         Auslösen(F.mSNL, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
@@ -120,6 +124,7 @@ Public Class BuSTests
         F.SNL.EndEdit()
         Assert.True(File.Exists(Teile & "Bolzen_2.wmf") And File.Exists(Teile & "Bolzen_2.info") And File.Exists(Teile & "Bolzen_.txt"))
         Assert.False(File.Exists(Teile & "Schrauben_2.dwg"))
+        Assert.True(File.Exists(Teile & "Schrauben_M8_1.dwg"))
         Assert.EndsWith("|Bolzen", CStr(Reg.Lesen("P_BS", "VerzeichnisListe")))
         Assert.Equal(Teile & "Bolzen_2", F.PB2.Tag)
         Assert.Equal(F.SNL.Rows.Cast(Of DataGridViewRow).Select(Function(R) R.Cells(0).Value), F.mnuTsSNL.Items.Cast(Of Object))
@@ -134,8 +139,19 @@ Public Class BuSTests
         Assert.False(F.SNL_SP2.Visible)
 
         Assert.Contains("(Bolzen)", Meldung(Sub() F.mSNL_Löschen.PerformClick(), DialogResult.Yes))
-        Assert.Empty(Directory.GetFiles(Teile, "Bolzen_*"))
+        Assert.Equal({"Bolzen_M8_1.dwg"}, Directory.GetFiles(Teile, "Bolzen_*").Select(Function(D) Path.GetFileName(D.Replace("\", "/"))))
         Assert.Equal(2, F.SNL.Rows.Count)
+
+        ' A file that can't be deleted: the message comes, and the window goes on reacting
+        Dim Fest = Bib & "Teile/" & F.SNL.SelectedRows(0).Cells(0).Value & "_1.dwg"
+        File.WriteAllText(Fest, "")
+        Shell("chattr +i " & Fest, AppWinStyle.Hide, True)
+        Try
+            Assert.StartsWith("Fehler beim Löschen", Meldung(Sub() F.mSNL_Löschen.PerformClick(), DialogResult.Yes, 2))
+        Finally
+            Shell("chattr -i " & Fest, AppWinStyle.Hide, True)
+        End Try
+        Assert.True(F.aktuall)
     End Sub
 
     <Fact>
@@ -299,6 +315,14 @@ Public Class BuSTests
         F.mSNL_Umbenennen.PerformClick()
         F.SNL.EditingControl.Text = ""
         F.SNL.EndEdit()
+        ' A file of the new name is there already: every file keeps the old name
+        File.WriteAllText(Teile & "Stifte_2.wmf", "")
+        F.mSNL_Umbenennen.PerformClick()
+        F.SNL.EditingControl.Text = "Stifte"
+        Assert.StartsWith("Fehler beim Umbenennen", Meldung(Sub() F.SNL.EndEdit()))
+        Assert.True(F.aktuall)
+        Assert.Equal({"Schrauben_.txt", "Schrauben_2.dwg", "Schrauben_2.info", "Schrauben_2.wmf", "Stifte_2.wmf"},
+                     Directory.GetFiles(Teile, "S*").Select(Function(D) Path.GetFileName(D.Replace("\", "/"))).OrderBy(Function(D) D, StringComparer.Ordinal))
         Assert.Equal("Schrauben", F.SNL.SelectedRows(0).Cells("SNL_SP1").Value)
         Assert.True(File.Exists(Teile & "Schrauben_2.wmf") And File.Exists(Teile & "Schrauben_.txt"))
         Assert.True(F.SNL.SelectedRows(0).Cells("SNL_SP1").ReadOnly)

@@ -262,6 +262,11 @@ Public Class ProjektVerwaltungTests
         Assert.False(File.Exists(Datei("Alpha/Achse_000.dwg")))
         Assert.DoesNotContain("Achse_000||", File.ReadAllText(Datei("Alpha/" & ProjektVerwaltung.DatenDatei)))
         Assert.Equal(4, F.L1.Rows.Count)
+        ' Kopie einer Zeichnung mit großgeschriebener Endung
+        Zeichnung("Alpha/LAGER.DWG")
+        CAD.DocOpen(Datei("Alpha/LAGER.DWG"))
+        F.L1_Ts_Kopieren.PerformClick()
+        Assert.True(File.Exists(Datei("Alpha/LAGER_000.dwg")))
     End Sub
 
     <Fact>

@@ -123,6 +123,13 @@ Public Class SchraffurTests
         Assert.Equal("AcDbPolyline", Objekte(0).ObjectName)
         Assert.Equal("06_NZ", Objekte(0).Layer)
         Assert.Contains("SetVariable OSMODE 512", Umgebung.Gesendet())
+        ' Repeated: a single click ends without a line, and the next line keeps the one before it.
+        Environment.SetEnvironmentVariable("BCAD_STANDIN_POINTS", "5,5,0;;0,0,0;10,0,0;;20,0,0;30,0,0;;")
+        F.mnuTsOK1.PerformClick()
+        Objekte = Modell()
+        Assert.Equal({"AcDbPolyline", "AcDbPolyline", "AcDbPolyline"}, Objekte.Select(Function(O) CStr(O.ObjectName)))
+        Assert.Equal({0.0, 0.0, 0.0}, Objekte(1).InsertionPoint)
+        Assert.Equal({20.0, 0.0, 0.0}, Objekte(2).InsertionPoint)
     End Sub
 
     <Fact>

@@ -154,9 +154,9 @@ Partial Public Class ProjektVerwaltung
 
             k = 0
             ' Tries suffixes in order until a free name is found: "Teil.dwg" becomes
-            ' "Teil_000.dwg", then "Teil_001.dwg", and so on. Only a lowercase ".dwg" is replaced.
+            ' "Teil_000.dwg", then "Teil_001.dwg", and so on. ".dwg" is found in any letter case.
             Do While True
-                dn1 = dn.Replace(".dwg", "_" & k.ToString.PadLeft(3, CChar("0")) & ".dwg")
+                dn1 = Strings.Replace(dn, ".dwg", "_" & k.ToString.PadLeft(3, CChar("0")) & ".dwg", Compare:=CompareMethod.Text)
 
                 If System.IO.File.Exists(dn1) = False Then
                     dn = dn1
@@ -196,7 +196,7 @@ Partial Public Class ProjektVerwaltung
 
                     Call CAD.StatusAnzeige(Sp.ZPv(0), False, True)
                     Call CAD.BksSichernWsetzen()
-                    ' Errors inside are swallowed, so the window is re-enabled and the UCS is
+                    ' Errors inside are reported, and the window is re-enabled and the UCS is
                     ' restored even if picking or writing the block fails.
                     Try
                         r3d = CAD.GetPoint(Nothing, Sp.A(113))
@@ -235,7 +235,7 @@ Partial Public Class ProjektVerwaltung
                             End If
                         End If
                     Catch ex As Exception
-
+                        Call InAnz(Sp.ZPv(87))
                     End Try
 
                     Call Fenster.EinAus(Me, True, True)
@@ -276,7 +276,7 @@ Partial Public Class ProjektVerwaltung
                 ' an escape inside a Lisp string. None of the inserted texts may contain a double
                 ' quote, which would end the Lisp string early.
                 lsp = "(defun C:PM_BAUGRUPPEANLEGEN(/ AS EP)" &
-                    "(setq as(ssget))(if(= aslenght 0)(alert """ & Sp.A(115) & """)(progn" &
+                    "(setq as(ssget))(if(= as nil)(alert """ & Sp.A(115) & """)(progn" &
                     "(setq ep(getpoint """ & Sp.A(113) & """))(if(= ep nil)(alert """ & Sp.A(114) & """)" &
                     "(progn(Command""_BMMECH"" """" """")(command""_BMFORM""as""""""_E"" ep """ & dn.Replace("\", "/") & DateiName1 & """)))))(princ))"
 

@@ -505,7 +505,7 @@ Partial Public Class Block
 
         '------------------------------
 
-        Istgröße = Fu.StringInDouble(Skalierung)
+        Istgröße = Fu.DoubleInString(Skalierung)
 
         Name = Erstellen("", AuswahlSatz, Anfang, Ende, TeileNr, TeileMaß)
 

@@ -45,22 +45,33 @@ Partial Class BuS
                     SNLRowEdit = Nothing
                     SVLRowEdit = Nothing
                 Case Else
-                    ' A page consists of every file whose name starts with the page name and an
-                    ' underscore, so all of them are renamed together.
+                    ' A page consists of every file whose name is the page name, an underscore
+                    ' and a suffix without a further underscore, so all of them are renamed
+                    ' together. If one rename fails, the files renamed before it take the old
+                    ' name again.
                     Such = Directory.GetFiles(Pfad, NamAlt & "_*.*")
-                    For n = 0 To Such.Length - 1
-                        ' InStrRev is 1-based and Substring 0-based, so the -1 starts the suffix
-                        ' at the last underscore. For example, "Alt_.txt" gives "_.txt" and
-                        ' "Alt_3.png" gives "_3.png"; each file keeps its suffix and takes the new
-                        ' page name.
-                        Nam = Such(n).Substring(InStrRev(Such(n), "_") - 1)
-                        ' RenameFile takes only the new file name, not a path, so each file stays
-                        ' in the same folder.
-                        My.Computer.FileSystem.RenameFile(Such(n), NamNeu & Nam)
-                    Next
-                    SNLRowEdit.Cells("SNL_SP1").Value = NamNeu
-                    SVLRowEdit.Cells("SVL_SNgewählt").Value = NamNeu
-                    mnuTsSNL.Items(SNLRowEdit.Index) = NamNeu
+                    Try
+                        For n = 0 To Such.Length - 1
+                            ' InStrRev is 1-based and Substring 0-based, so the -1 starts the suffix
+                            ' at the last underscore. For example, "Alt_.txt" gives "_.txt" and
+                            ' "Alt_3.png" gives "_3.png"; each file keeps its suffix and takes the new
+                            ' page name.
+                            Nam = Such(n).Substring(InStrRev(Such(n), "_") - 1)
+                            ' RenameFile takes only the new file name, not a path, so each file stays
+                            ' in the same folder.
+                            If Path.GetFileName(Such(n).Replace("\", "/")).LastIndexOf("_") = NamAlt.Length Then My.Computer.FileSystem.RenameFile(Such(n), NamNeu & Nam)
+                        Next
+                        SNLRowEdit.Cells("SNL_SP1").Value = NamNeu
+                        SVLRowEdit.Cells("SVL_SNgewählt").Value = NamNeu
+                        mnuTsSNL.Items(SNLRowEdit.Index) = NamNeu
+                    Catch ex As Exception
+                        For n = n - 1 To 0 Step -1
+                            Nam = Such(n).Substring(InStrRev(Such(n), "_") - 1)
+                            If Path.GetFileName(Such(n).Replace("\", "/")).LastIndexOf("_") = NamAlt.Length Then My.Computer.FileSystem.RenameFile(Pfad & NamNeu & Nam, NamAlt & Nam)
+                        Next
+                        SNLRowEdit.Cells("SNL_SP1").Value = NamAlt
+                        MsgBox("Fehler beim Umbenennen der Dateien" & vbCrLf & ex.Message, vbExclamation + vbSystemModal + vbMsgBoxSetForeground, Sp.BuS(0))
+                    End Try
                     SVL_EinträgeSichern()
                     DIA_ListeAk(-1)
 
@@ -124,8 +135,9 @@ Partial Class BuS
                 temp = Directory.GetFiles(Pfad, Nam & "_*.*")
                 For n = 0 To temp.Length - 1
                     ' Files go to the recycle bin. If the user cancels the dialog, an exception is
-                    ' thrown and handled by the Catch below.
-                    My.Computer.FileSystem.DeleteFile(temp(n), UIOption.OnlyErrorDialogs, RecycleOption.SendToRecycleBin, UICancelOption.ThrowException)
+                    ' thrown and handled by the Catch below. Files of another page whose name
+                    ' starts with this one and an underscore have a further underscore and stay.
+                    If Path.GetFileName(temp(n).Replace("\", "/")).LastIndexOf("_") = Nam.Length Then My.Computer.FileSystem.DeleteFile(temp(n), UIOption.OnlyErrorDialogs, RecycleOption.SendToRecycleBin, UICancelOption.ThrowException)
                 Next
 
                 SNLRow = SNL.Rows(SNL.SelectedCells(0).RowIndex)
@@ -148,6 +160,7 @@ Partial Class BuS
             aktuall = True
         Catch ex As Exception
             MsgBox("Fehler beim Löschen der Dateien" & vbCrLf & ex.Message, vbQuestion + vbYesNo + vbSystemModal + vbMsgBoxSetForeground, Sp.BuS(0))
+            aktuall = True
         End Try
 
     End Sub
@@ -290,9 +303,10 @@ Partial Class BuS
             ' customer ref. TextLesen reads by the same positions, so a "|" typed into a field
             ' shifts every later field.
             Dim Inhalt As String = E_I.Text & "|" & E_ZeichnungNr.Text & "|" & E_Bezeichnung1.Text & "|" & E_Bezeichnung2.Text & "|" & E_TeileMaß.Text & "|" & E_Breite.Value.ToString & "|" & E_Höhe.Value.ToString & "|" & E_Länge.Value.ToString & "|" & E_URL.Text & "|" & E_ZeichnungNr.Tag & "|" & E_KundenRefDaten
-            ' Any error is swallowed, so nothing is written and the user gets no message.
+            ' A file that can't be written is reported, so the edits are not lost unseen.
             File.WriteAllText(Datei, Inhalt)
         Catch ex As Exception
+            MsgBox("Fehler beim Speichern der Datei" & vbCrLf & ex.Message, vbExclamation + vbSystemModal + vbMsgBoxSetForeground, Sp.BuS(0))
         End Try
     End Sub
 

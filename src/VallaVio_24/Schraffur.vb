@@ -431,7 +431,8 @@ Public Class Schraffur
 
                 Layer.NummerSeiteErstellenSetzen(6, "NZ", False, True, True)
                 ' Index of the last element before the temporary preview lines. Everything from
-                ' here to Anz is deleted once the sketch polyline replaces them.
+                ' here to Anz is deleted once the sketch polyline replaces them; after each
+                ' polyline it moves past it.
                 Anz1 = CShort(CAD.LetztesElementIndex())
 
                 Do Until Definitionen.LISP_ABBRUCH
@@ -547,10 +548,11 @@ Public Class Schraffur
                         LIste_AreaL(AnzA, 1) = CDbl(ZW(1, 1))
 
                         CAD.AddLwPolyline(LIste_AreaL, 0, AnzA, False)
-
-                        A_Area.Clear()
+                        Anz1 = CShort(CAD.LetztesElementIndex())
 
                     End If
+                    ' A single click is dropped too, so it does not start the next line.
+                    A_Area.Clear()
 
                     If Not wiederholen Then Definitionen.LISP_ABBRUCH = True
 

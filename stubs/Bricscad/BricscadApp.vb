@@ -220,18 +220,17 @@ Namespace BricscadApp
             App = A
         End Sub
 
-        ''' <summary>Gibt den nächsten Punkt aus BCAD_STANDIN_POINTS ("x,y,z;x,y,z..."); danach Abbruch (Fehler).</summary>
+        ''' <summary>Gibt den nächsten Punkt aus BCAD_STANDIN_POINTS ("x,y,z;x,y,z..."; ein leerer Eintrag ist ein Abbruch); danach Abbruch (Fehler).</summary>
         Public Function GetPoint(Optional Point As Object = Nothing, Optional Prompt As Object = Nothing) As Object
             Dim T As String = If(Environment.GetEnvironmentVariable("BCAD_STANDIN_POINTS"), "")
             If T <> App.PunkteText Then
                 App.PunkteText = T
                 App.PunktNr = 0
             End If
-            Dim Teile = T.Split(New Char() {";"c}, StringSplitOptions.RemoveEmptyEntries)
-            If App.PunktNr >= Teile.Length Then Throw New COMException("Eingabe abgebrochen")
-            Dim P = Datei.Punkt(Teile(App.PunktNr))
+            Dim Teile = T.Split(";"c)
             App.PunktNr += 1
-            Return P
+            If App.PunktNr > Teile.Length OrElse Teile(App.PunktNr - 1) = "" Then Throw New COMException("Eingabe abgebrochen")
+            Return Datei.Punkt(Teile(App.PunktNr - 1))
         End Function
 
         Public Sub Prompt(Message As String)

@@ -1,6 +1,3 @@
-Imports System.Array
-Imports System.ComponentModel
-
 Namespace ZendeRo_Win_24
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Friend Class BuS

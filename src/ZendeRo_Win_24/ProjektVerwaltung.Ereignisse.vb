@@ -178,7 +178,7 @@ Partial Public Class ProjektVerwaltung
         ' the stored list must not have more entries than LI.
         Dim SpaltenFolge As Array = Reg.Lesen(Key, "SS").ToString.Split("|"c)
 
-        For i = 0 To CShort(SpaltenFolge.Length - 1)
+        For i = 0 To SpaltenFolge.Length - 1
             L1.Columns(LI(i)).DisplayIndex = CInt(SpaltenFolge(i))
         Next
 
@@ -245,7 +245,7 @@ Partial Public Class ProjektVerwaltung
 
         ' Saves each LI column's DisplayIndex so Load can restore the order. For example "0|2|1|"
         ' is trimmed to "0|2|1".
-        For i = 0 To CShort(LI.Length - 1)
+        For i = 0 To LI.Length - 1
             e += L1.Columns(LI(i)).DisplayIndex.ToString & "|"
         Next
         e = e.Trim("|"c)
@@ -328,7 +328,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub TS_VSB_Löschen_Click(sender As Object, e As EventArgs) Handles TS_VSB_Löschen.Click
         DateienLöschen(True)
     End Sub
-    Private Sub L0_Ts_ProjektPfadHinzu_Click_1(sender As Object, e As EventArgs) Handles L0_Ts_ProjektPfadHinzu.Click
+    Private Sub L0_Ts_ProjektPfadHinzu_Click(sender As Object, e As EventArgs) Handles L0_Ts_ProjektPfadHinzu.Click
         Try
             Dim fd As New FolderBrowserDialog
 
@@ -487,7 +487,7 @@ Partial Public Class ProjektVerwaltung
 
             Try
 
-                v = L0_GewähltesProjektVerzeichnis.ToString.TrimEnd("\"c)
+                v = L0_GewähltesProjektVerzeichnis().TrimEnd("\"c)
                 ' s is the parent folder: InStrRev is 1-based, so "D:\P\A\B" gives 7 and
                 ' Substring(0, 6) gives "D:\P\A".
                 s = v.Substring(0, InStrRev(v, "\") - 1)
@@ -543,9 +543,8 @@ Partial Public Class ProjektVerwaltung
     End Sub
     Private Sub L1_KeyUp(sender As Object, e As KeyEventArgs) Handles L1.KeyUp
         Select Case e.KeyValue
-            ' Key codes 38 and 40 are the Up and Down arrows, so moving through rows by keyboard
-            ' re-marks the row the same way a mouse click does.
-            Case 38, 40
+            ' Moving through rows by keyboard re-marks the row the same way a mouse click does.
+            Case Keys.Up, Keys.Down
                 L1_Markieren()
         End Select
     End Sub

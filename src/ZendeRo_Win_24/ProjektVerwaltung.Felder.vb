@@ -110,7 +110,7 @@ Partial Public Class ProjektVerwaltung
     ''' These are the names of L1's text columns, split on "|" into twelve entries, with
     ''' L1_DateiNamen at index 0. Being typed As Array, the elements come back as Object.
     ''' </summary>
-    ReadOnly LI As Array = "L1_DateiNamen|L1_CadBezeichnung1|L1_CadBezeichnung2|L1_CadZeichnungsNamen|L1_CadErstellerNamen|L1_CadErstellDatum|L1_CadWaermebehandlung|L1_CadOberflaeche|L1_CadMassstab|L1_CadWerkstoff|L1_CadGewicht|L1_Bemerkung".ToString.Split("|")
+    ReadOnly LI As Array = "L1_DateiNamen|L1_CadBezeichnung1|L1_CadBezeichnung2|L1_CadZeichnungsNamen|L1_CadErstellerNamen|L1_CadErstellDatum|L1_CadWaermebehandlung|L1_CadOberflaeche|L1_CadMassstab|L1_CadWerkstoff|L1_CadGewicht|L1_Bemerkung".Split("|")
     ''' <summary>
     ''' This is the column separator, two characters long and distinct from the single "|" used only
     ''' to build LI; a value containing "||" would be cut at that point.

@@ -8,13 +8,12 @@ Partial Public Class ProjektVerwaltung
         Dim k, znr As Short
         Dim projektverzeichnis, z, s1, z0 As String
         Dim positionen() As String
-        Dim ListBox As System.Object
+        Dim Dokumente As Object
 
         Call InAnz(Sp.A(38))
         Call NetzwerkEvents(False)
 
         Dim geöffnete_Dateien As List(Of NamenListe) = New List(Of NamenListe)
-        geöffnete_Dateien.Clear()
 
         s1 = ""
 
@@ -25,7 +24,7 @@ Partial Public Class ProjektVerwaltung
 
             If CAD.ObjektSuchen(True) = 2 Then
 
-                ListBox = BCadObj.Documents
+                Dokumente = BCadObj.Documents
 
                 ' L1_AktuellePosition holds row indices joined by "-", for example "0-3-7". An
                 ' entry that is not a number or not a valid row raises an exception, which ends in
@@ -33,24 +32,22 @@ Partial Public Class ProjektVerwaltung
                 positionen = L1_AktuellePosition.Split("-"c)
 
                 For k = 0 To positionen.Length - 1
-                    ' ".ToUpper" applies only to the literal, so the path ends in ".DWG". The
-                    ' comparison below ignores case, so this does not affect matching.
-                    z = projektverzeichnis & L1.Rows(CInt(positionen(k))).Cells("L1_DateiNamen").Value & ".dwg".ToUpper
+                    z = projektverzeichnis & L1.Rows(CInt(positionen(k))).Cells("L1_DateiNamen").Value & ".dwg"
 
                     ' Runs from the last document down to the first because closing a document
                     ' removes it from the collection, and counting down keeps the indices not yet
                     ' visited valid.
-                    For znr = ListBox.Count - 1 To 0 Step -1
-                        z0 = ListBox.Item(znr).FullName
+                    For znr = Dokumente.Count - 1 To 0 Step -1
+                        z0 = Dokumente.Item(znr).FullName
                         If z.ToUpper = z0.ToUpper Then
                             ' Saved drawings are closed at once. Unsaved ones are collected so the
                             ' user is asked only once for all of them.
-                            If ListBox.Item(znr).Saved Then
-                                ListBox.Item(znr).Close()
+                            If Dokumente.Item(znr).Saved Then
+                                Dokumente.Item(znr).Close()
                             Else
                                 CAD.CommandSend("(Command""_BMMECH"" """" """")", True)
-                                geöffnete_Dateien.Add(New NamenListe With {.Obj = ListBox.Item(znr)})
-                                s1 = s1 & ListBox.Item(znr).Name.ToString & vbCrLf
+                                geöffnete_Dateien.Add(New NamenListe With {.Obj = Dokumente.Item(znr)})
+                                s1 = s1 & Dokumente.Item(znr).Name.ToString & vbCrLf
                             End If
                         End If
                     Next
@@ -58,10 +55,10 @@ Partial Public Class ProjektVerwaltung
 
                 If s1 <> "" Then
                     Dim fehleranzeigehöhe As Short
-                    ' Splitting uses only the first character of vbCrLf, and s1 ends with a line
-                    ' break, so the array has one element more than there are names. With two
-                    ' unsaved drawings it has 3 elements, giving a height of 150 + 14 * 3 = 192.
-                    Dim geöffnete_Elemente() As String = s1.Split(CChar(vbCrLf))
+                    ' s1 ends with a line break, so splitting at its carriage returns gives one
+                    ' element more than there are names. With two unsaved drawings it has 3
+                    ' elements, giving a height of 150 + 14 * 3 = 192.
+                    Dim geöffnete_Elemente() As String = s1.Split(ControlChars.Cr)
                     fehleranzeigehöhe = 150 + (14 * geöffnete_Elemente.Length)
                     ' Cancel leaves every unsaved drawing open, No closes them without saving, and
                     ' Yes saves each one before closing it.
@@ -156,7 +153,7 @@ Partial Public Class ProjektVerwaltung
             ' Tries suffixes in order until a free name is found: "Teil.dwg" becomes
             ' "Teil_000.dwg", then "Teil_001.dwg", and so on. ".dwg" is found in any letter case.
             Do While True
-                dn1 = Strings.Replace(dn, ".dwg", "_" & k.ToString.PadLeft(3, CChar("0")) & ".dwg", Compare:=CompareMethod.Text)
+                dn1 = Strings.Replace(dn, ".dwg", "_" & k.ToString.PadLeft(3, "0"c) & ".dwg", Compare:=CompareMethod.Text)
 
                 If System.IO.File.Exists(dn1) = False Then
                     dn = dn1
@@ -177,7 +174,7 @@ Partial Public Class ProjektVerwaltung
     Private Sub L1_Ts_Anlegen_Click(sender As Object, e As EventArgs) Handles L1_Ts_Anlegen.Click
         Dim DateiName, DateiName1 As String
         Dim r3d As Double()
-        Dim Ansicht As Object
+        Dim Auswahl As Object
         Dim index As Short
 
         Call InAnz("")
@@ -202,10 +199,10 @@ Partial Public Class ProjektVerwaltung
                         r3d = CAD.GetPoint(Nothing, Sp.A(113))
                         If r3d IsNot Nothing Then
 
-                            Ansicht = CAD.AuswahlsatzFenster()
+                            Auswahl = CAD.AuswahlsatzFenster()
                             ' An empty window selection writes no file and adds no row.
-                            If Ansicht.count <> 0 Then
-                                Call CAD.AddWBlock(Ansicht, 0, 0, DateiName & DateiName1, "", r3d)
+                            If Auswahl.count <> 0 Then
+                                Call CAD.AddWBlock(Auswahl, 0, 0, DateiName & DateiName1, "", r3d)
                                 ' While aktuall is False, changes to the search text are not
                                 ' written to the registry. It is set back to True after the window
                                 ' is re-enabled.
@@ -423,18 +420,18 @@ Partial Public Class ProjektVerwaltung
                         ' weight and material, and field 8 is the remark. Field 7 is not read.
                         st = StkDaten(g).Split(";"c)
 
-                        If PosNr1.Positionsnummer = st(0).Trim(CChar("""")) Then
-                            st1 = st(1).ToString.Split("¦"c)
-                            PosNr1.Bezeichnung1 = st1(0).Trim(CChar("""")).Trim(CChar(" "))
+                        If PosNr1.Positionsnummer = st(0).Trim(""""c) Then
+                            st1 = st(1).Split("¦"c)
+                            PosNr1.Bezeichnung1 = st1(0).Trim(""""c).Trim(" "c)
                             ' A designation with fewer sub-fields leaves the missing parts empty
                             ' instead of stopping the update.
                             Try
-                                PosNr1.Bezeichnung2 = st1(2).Trim(CChar("""")).Trim(CChar(" "))
+                                PosNr1.Bezeichnung2 = st1(2).Trim(""""c).Trim(" "c)
                             Catch ex As Exception
                                 PosNr1.Bezeichnung2 = ""
                             End Try
                             Try
-                                PosNr1.ZeichnungNr = st1(1).Trim(CChar("""")).Trim(CChar(" "))
+                                PosNr1.ZeichnungNr = st1(1).Trim(""""c).Trim(" "c)
                             Catch ex As Exception
                                 PosNr1.ZeichnungNr = ""
                             End Try
@@ -478,8 +475,6 @@ Partial Public Class ProjektVerwaltung
         Dim positionen() As String
         Dim zeile As DataGridViewRow
 
-        Dim blk_attrib_Text As List(Of Object) = New List(Of Object)
-
 
         Call InAnz("")
         If CAD.ObjektSuchen(True) < 2 Then
@@ -511,7 +506,6 @@ Partial Public Class ProjektVerwaltung
                 For k = 0 To positionen.Length - 1
                     zeile = L1.Rows(CInt(positionen(k)))
 
-                    blk_attrib_Text.Clear()
                     z = zeile.Cells("L1_DateiNamen").Value & ".dwg"
                     benennung = zeile.Cells("L1_CadZeichnungsNamen").Value
                     benennung1 = zeile.Cells("L1_CadBezeichnung1").Value
@@ -569,7 +563,7 @@ Partial Public Class ProjektVerwaltung
     ''' </summary>
     Private Sub L1_Ts_3dDruck_Click(sender As Object, e As EventArgs) Handles L1_Ts_3dDruck.Click
         Call InAnz("")
-        Dim _Datei1 As String
+        Dim Datei As String
 
         '--------------------------------------------------------------------------
         Select Case False
@@ -585,22 +579,22 @@ Partial Public Class ProjektVerwaltung
 
         End Select
         '------------------------------------------------------------------------------------
-        _Datei1 = AktiveZeichnungPfad()
+        Datei = AktiveZeichnungPfad()
 
-        If _Datei1 = "" Then Exit Sub
+        If Datei = "" Then Exit Sub
 
         ' Opens the chosen drawing only when it is not already the active one.
-        If _Datei1 <> BCadObj.ActiveDocument.FullName Then CAD.DocOpen(_Datei1)
+        If Datei <> BCadObj.ActiveDocument.FullName Then CAD.DocOpen(Datei)
 
         Call Fenster.EinAus(Me, False, True)
         Call CAD.ParameterSet("CTAB", "MODEL")
 
         ' The extension is appended to the full drawing path, so "Welle.dwg" becomes
         ' "Welle.dwg.stl".
-        _Datei1 = _Datei1 & ".stl"
-        _Datei1 = _Datei1.Replace("\", "/")
+        Datei = Datei & ".stl"
+        Datei = Datei.Replace("\", "/")
 
-        Call CAD.StatusAnzeige(Sp.ZPv(0) & " " & Sp.ZPv(101) & vbCrLf & vbCrLf & OP_Programm_3dDruckerPfad.Text & _Datei1, False, True)
+        Call CAD.StatusAnzeige(Sp.ZPv(0) & " " & Sp.ZPv(101) & vbCrLf & vbCrLf & OP_Programm_3dDruckerPfad.Text & Datei, False, True)
 
         Call CAD.BksSichernWsetzen()
 
@@ -612,16 +606,16 @@ Partial Public Class ProjektVerwaltung
 
         Call CAD.Regen()
         ' An earlier export with the same name is removed before STLOUT writes the new one.
-        If System.IO.File.Exists(_Datei1) Then System.IO.File.Delete(_Datei1)
+        If System.IO.File.Exists(Datei) Then System.IO.File.Delete(Datei)
 
         ' HIER ist namen.namen.stl gemeint => StlOUT und 3dDrucker EXE Datei
 
-        Call CAD.CommandSend("(command""_STLOUT"" ""_all"" """" ""_Y""  ""_D"" """ & _Datei1 & """)", True)
+        Call CAD.CommandSend("(command""_STLOUT"" ""_all"" """" ""_Y""  ""_D"" """ & Datei & """)", True)
 
         BCadObj.Visible = False
         ' With Wait set to True and a timeout of -1, Shell blocks until the printer program exits.
         ' CAD stays hidden for that whole time and is shown again only afterwards.
-        Shell("""" & OP_Programm_3dDruckerPfad.Text & """ """ & _Datei1 & """", AppWinStyle.MaximizedFocus, True, -1)
+        Shell("""" & OP_Programm_3dDruckerPfad.Text & """ """ & Datei & """", AppWinStyle.MaximizedFocus, True, -1)
 
         BCadObj.Visible = True
 

@@ -21,7 +21,7 @@ Partial Class Ansicht
         Me.Tab = New System.Windows.Forms.TabControl
         Me.TabAnsicht = New System.Windows.Forms.TabPage
         Me.VorwahlStandard = New System.Windows.Forms.Button
-        Me.VorwahDraufsicht = New System.Windows.Forms.Button
+        Me.VorwahlDraufsicht = New System.Windows.Forms.Button
         Me.VorwahlAlle = New System.Windows.Forms.Button
         Me.AnsichtMasstab = New System.Windows.Forms.ComboBox
         Me.AnsichtMasstabT = New System.Windows.Forms.Label
@@ -275,7 +275,7 @@ Partial Class Ansicht
         '
         Me.TabAnsicht.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
         Me.TabAnsicht.Controls.Add(Me.VorwahlStandard)
-        Me.TabAnsicht.Controls.Add(Me.VorwahDraufsicht)
+        Me.TabAnsicht.Controls.Add(Me.VorwahlDraufsicht)
         Me.TabAnsicht.Controls.Add(Me.VorwahlAlle)
         Me.TabAnsicht.Controls.Add(Me.AnsichtMasstab)
         Me.TabAnsicht.Controls.Add(Me.AnsichtMasstabT)
@@ -311,21 +311,21 @@ Partial Class Ansicht
         Me.VorwahlStandard.TextAlign = System.Drawing.ContentAlignment.TopCenter
         Me.VorwahlStandard.UseVisualStyleBackColor = False
         '
-        'VorwahDraufsicht
+        'VorwahlDraufsicht
         '
-        Me.VorwahDraufsicht.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.VorwahDraufsicht.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
-        Me.VorwahDraufsicht.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.VorwahDraufsicht.FlatAppearance.BorderSize = 0
-        Me.VorwahDraufsicht.FlatStyle = System.Windows.Forms.FlatStyle.Flat
-        Me.VorwahDraufsicht.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.VorwahDraufsicht.Location = New System.Drawing.Point(312, 9)
-        Me.VorwahDraufsicht.Name = "VorwahDraufsicht"
-        Me.VorwahDraufsicht.Size = New System.Drawing.Size(85, 22)
-        Me.VorwahDraufsicht.TabIndex = 159
-        Me.VorwahDraufsicht.Text = "VorwahDraufsicht"
-        Me.VorwahDraufsicht.TextAlign = System.Drawing.ContentAlignment.TopCenter
-        Me.VorwahDraufsicht.UseVisualStyleBackColor = False
+        Me.VorwahlDraufsicht.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.VorwahlDraufsicht.BackColor = System.Drawing.Color.FromArgb(CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer), CType(CType(240, Byte), Integer))
+        Me.VorwahlDraufsicht.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.VorwahlDraufsicht.FlatAppearance.BorderSize = 0
+        Me.VorwahlDraufsicht.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.VorwahlDraufsicht.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.VorwahlDraufsicht.Location = New System.Drawing.Point(312, 9)
+        Me.VorwahlDraufsicht.Name = "VorwahlDraufsicht"
+        Me.VorwahlDraufsicht.Size = New System.Drawing.Size(85, 22)
+        Me.VorwahlDraufsicht.TabIndex = 159
+        Me.VorwahlDraufsicht.Text = "VorwahlDraufsicht"
+        Me.VorwahlDraufsicht.TextAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.VorwahlDraufsicht.UseVisualStyleBackColor = False
         '
         'VorwahlAlle
         '

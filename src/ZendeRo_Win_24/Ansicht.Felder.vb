@@ -30,7 +30,7 @@ Partial Public Class Ansicht
     Friend WithEvents DetailRadius As NumericUpDown
     Friend WithEvents DetailRadiusM As Button
     Friend WithEvents VorwahlStandard As Button
-    Friend WithEvents VorwahDraufsicht As Button
+    Friend WithEvents VorwahlDraufsicht As Button
     Friend WithEvents VorwahlAlle As Button
     Friend WithEvents TabBruch As TabPage
     Friend WithEvents Tab As TabControl
@@ -82,12 +82,6 @@ Partial Public Class Ansicht
     ''' NullReferenceException. As an untyped Array, its items come back as Object.
     ''' </summary>
     Private ListeMass As Array
-
-    ''' <summary>
-    ''' Typed As Object, so any member called on it is late-bound. Such calls compile only with
-    ''' Option Strict Off, and a wrong member name fails at run time, not at compile time.
-    ''' </summary>
-    Private Li As Object
 
 #End Region
 

@@ -49,7 +49,7 @@ Partial Public Class Ansicht
         TabSchnitt.Text = Sp.AN(2)
         TabDetail.Text = Sp.AN(3)
         TabBruch.Text = Sp.AN(4)
-        VorwahDraufsicht.Text = Sp.AN(5)
+        VorwahlDraufsicht.Text = Sp.AN(5)
         VorwahlStandard.Text = Sp.AN(6)
         VorwahlAlle.Text = Sp.AN(7)
         AnsichtMasstabT.Text = Sp.AN(8)

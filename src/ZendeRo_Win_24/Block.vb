@@ -1,6 +1,3 @@
-Imports Microsoft.VisualBasic.FileIO
-Imports BricscadDb
-
 Namespace ZendeRo_Win_24
 Partial Public Class Block
 
@@ -156,7 +153,6 @@ Partial Public Class Block
         'An den gesetzen Einfügungspunkt werden die Anfangs-Koordinaten (0,0,0) eingefügt (xy normalerweise in der Mitte des Bildes)
         'Die Zeichnung wird in die aktuell geöfnete Zeichnung eingefügt
 
-        Dim Istgröße As String
         Dim Name() As String
         Dim qPos, hPos As Short
         Dim QuellBlock As String
@@ -165,7 +161,6 @@ Partial Public Class Block
 
         '------------------------------
 
-        Istgröße = Fu.StringInDouble(Skalierung)
         If Pfad = "" Then
             Name = Erstellen(Pfad, AuswahlSatz, Anfang, Ende, TeileNr, TeileMaß)
             Pfad = Reg.Lesen("Pfad", "Temp") & Name(0)
@@ -613,7 +608,7 @@ Partial Public Class Block
         Dim PosNrSatz As Definitionen.PosNrSatz = Listen.RefListeProgrammSuchen(TeileNr, False)
 
 
-        Dim Dateiname, LayerName, Bezeichnung, Maße As String
+        Dim Dateiname, BlockName, Bezeichnung, Maße As String
 
         ' If the part number is not found, TeileNr and TeileMaß are used unchanged.
         If PosNrSatz.Fehler = False Then
@@ -651,8 +646,8 @@ Partial Public Class Block
 
         ' The suffix is the current time in whole seconds, in hex. For example 255 seconds gives
         ' "FF". Two calls within the same second give the same Name(0).
-        LayerName = Dateiname & Hex(Fix(Now.Ticks / 10000000))
-        Return {LayerName, Dateiname}
+        BlockName = Dateiname & Hex(Fix(Now.Ticks / 10000000))
+        Return {BlockName, Dateiname}
 
     End Function
 

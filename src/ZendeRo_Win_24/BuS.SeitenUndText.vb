@@ -179,7 +179,7 @@ Partial Class BuS
         ' Enter without Ctrl moves focus through a fixed cycle: text, drawing no. (if visible),
         ' desc1, desc2, dimensions, URL (if visible), width, height, length, then back to text.
         ' Select(0, 1000) selects the whole field.
-        If e.KeyValue = 13 And e.Control = False Then
+        If e.KeyValue = Keys.Enter And e.Control = False Then
             Select Case sender.name
                 Case "E_I"
                     ' The line break Enter typed before the caret is taken out before focus moves on.
@@ -291,7 +291,7 @@ Partial Class BuS
         End Try
     End Sub
 
-    Private Sub mnuTeHilfe_Click_1(sender As Object, e As EventArgs) Handles mnuTeHilfe.Click
+    Private Sub mnuTeHilfe_Click(sender As Object, e As EventArgs) Handles mnuTeHilfe.Click
         Fu.HilfeDateiStart("b-s_text.html")
     End Sub
 
@@ -324,7 +324,6 @@ Partial Class BuS
                     E_URL.Text = ""
                     E_I.Text = ""
                     E_ZeichnungNr.Text = ""
-                    E_ZeichnungNr.Tag = ""
                     E_ZeichnungNr.Tag = ""
                     E_Bezeichnung1.Text = ""
                     E_Bezeichnung2.Text = ""
@@ -369,17 +368,17 @@ Partial Class BuS
                         E_URL.Text = ""
                     End Try
                     Try
-                        E_Breite.Value = Fu.StringInDouble(CStr(Teile(5)))
+                        E_Breite.Value = Fu.StringInDouble(Teile(5))
                     Catch ex As Exception
                         E_Breite.Value = 0
                     End Try
                     Try
-                        E_Höhe.Value = Fu.StringInDouble(CStr(Teile(6)))
+                        E_Höhe.Value = Fu.StringInDouble(Teile(6))
                     Catch ex As Exception
                         E_Höhe.Text = "0"
                     End Try
                     Try
-                        E_Länge.Value = Fu.StringInDouble(CStr(Teile(7)))
+                        E_Länge.Value = Fu.StringInDouble(Teile(7))
                     Catch ex As Exception
                         E_Länge.Text = "0"
                     End Try

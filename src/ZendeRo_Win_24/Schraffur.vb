@@ -1,12 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports System.Windows.Forms.VisualStyles.VisualStyleElement.ProgressBar
-Imports BricscadApp
-Imports Microsoft.Win32
-Imports System.Windows.Forms
-Imports System
-Imports BricscadDb
-Imports Bricscad.Colors
-
 Namespace ZendeRo_Win_24
 Public Class Schraffur
 
@@ -102,7 +93,7 @@ Public Class Schraffur
 
     End Sub
 
-    Private Sub Übersicht_FormClosed(ByVal sender As System.Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Schraffur_FormClosed(ByVal sender As System.Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
 
         Fenster.WennMöglichSchließen(Me)
 
@@ -289,7 +280,7 @@ Public Class Schraffur
 
         Dim Distanz, Basis, Neigung As Double
 
-        Dim ZW(2, 3), Hilf, ZA(2) As Double
+        Dim ZW(2, 3), Hilf As Double
         Dim LIste_AreaL(1, 1) As Double
 
         Dim Punkt, LIste_Area, LIste_F As Object
@@ -335,9 +326,9 @@ Public Class Schraffur
                 ' Layers whose names start with either layer prefix are switched off while
                 ' picking. UC records only the ones this loop switched off, so the restore below
                 ' leaves layers the user had off untouched.
-                For I = 0 To CShort(Layer0.Count - 1)
-                    If Layer0.Item(I).Name.StartsWith(CStr(LI.Layernummer & LI.Namen)) Or
-                            Layer0.Item(I).Name.StartsWith(CStr(LIA.Layernummer & LIA.Namen)) Then
+                For I = 0 To Layer0.Count - 1
+                    If Layer0.Item(I).Name.StartsWith(LI.Layernummer & LI.Namen) Or
+                            Layer0.Item(I).Name.StartsWith(LIA.Layernummer & LIA.Namen) Then
                         If Layer0.Item(I).LayerOn Then
                             ' Layer ausblenden
                             Layer0.Item(I).LayerOn = False
@@ -416,7 +407,7 @@ Public Class Schraffur
                 Loop
 
                 ' UC holds late-bound layer objects; LayerOn is resolved at run time.
-                For I = 0 To CShort(UC.Count - 1)
+                For I = 0 To UC.Count - 1
                     UC(I).LayerOn = True
                 Next
 
@@ -433,7 +424,7 @@ Public Class Schraffur
                 ' Index of the last element before the temporary preview lines. Everything from
                 ' here to Anz is deleted once the sketch polyline replaces them; after each
                 ' polyline it moves past it.
-                Anz1 = CShort(CAD.LetztesElementIndex())
+                Anz1 = CAD.LetztesElementIndex()
 
                 Do Until Definitionen.LISP_ABBRUCH
                     Punkt = CAD.GetPoint(Nothing, Sp.SRA(13))
@@ -472,13 +463,13 @@ Public Class Schraffur
                     ' At least two points are needed for a segment. A single click draws nothing.
                     If A_Area.Count > 1 Then
 
-                        Anz = CShort(CAD.LetztesElementIndex())
+                        Anz = CAD.LetztesElementIndex()
                         CAD.AuswahlsatzLöschen(Anz1, Anz)
 
                         Distanz = CDbl(SkizzenFaktor.Value)
                         Basis = 0
 
-                        For I = 1 To CShort(A_Area.Count - 1)
+                        For I = 1 To A_Area.Count - 1
                             ZW(0, 0) = A_Area(I - 1)(0)
                             ZW(0, 1) = A_Area(I - 1)(1)
 
@@ -492,16 +483,16 @@ Public Class Schraffur
                         ' segment lengths sum to no more than the floor of their total, and 2 is
                         ' added for the start and end vertex. Example: segments 10 and 7 with
                         ' Distanz 1.5 give 11 + 2 + 3 = 16 rows, and indices 0 to 11 are used.
-                        AnzL = CShort(Fix(Basis / Distanz) + 2 + A_Area.Count)
+                        AnzL = Fix(Basis / Distanz) + 2 + A_Area.Count
 
                         ReDim LIste_AreaL(AnzL, 3)
 
                         AnzA = 0
 
-                        LIste_AreaL(AnzA, 0) = CDbl(A_Area(0)(0))
-                        LIste_AreaL(AnzA, 1) = CDbl(A_Area(0)(1))
+                        LIste_AreaL(AnzA, 0) = A_Area(0)(0)
+                        LIste_AreaL(AnzA, 1) = A_Area(0)(1)
 
-                        For I = 1 To CShort(A_Area.Count - 1)
+                        For I = 1 To A_Area.Count - 1
                             ZW(0, 0) = A_Area(I - 1)(0)
                             ZW(0, 1) = A_Area(I - 1)(1)
 
@@ -509,7 +500,7 @@ Public Class Schraffur
                             ZW(1, 1) = A_Area(I)(1)
                             Basis = CAD.Distance(ZW, 0, 1)
 
-                            AnzL = CShort(Fix(Basis / Distanz))
+                            AnzL = Fix(Basis / Distanz)
 
                             Hilf = 0
 
@@ -520,21 +511,21 @@ Public Class Schraffur
                             ' 0 to Distanz. Example: length 5 and Distanz 1.5 give samples at 1.5,
                             ' 3.0 and 4.5, each shifted 0 to 1.5. SkizzenFaktor is therefore both
                             ' the step and the maximum deflection.
-                            For II = 0 To CShort(AnzL - 1)
+                            For II = 0 To AnzL - 1
 
                                 AnzA += 1
                                 Hilf = Hilf + Distanz
 
                                 LIste_F = CAD.Polar(ZW, 0, Neigung, Hilf)
 
-                                ZW(2, 0) = CDbl(LIste_F(0))
-                                ZW(2, 1) = CDbl(LIste_F(1))
+                                ZW(2, 0) = LIste_F(0)
+                                ZW(2, 1) = LIste_F(1)
 
                                 Randomize()
                                 LIste_F = CAD.Polar(ZW, 2, Neigung - (Math.PI / 2), Rnd() * Distanz)
 
-                                LIste_AreaL(AnzA, 0) = CDbl(LIste_F(0))
-                                LIste_AreaL(AnzA, 1) = CDbl(LIste_F(1))
+                                LIste_AreaL(AnzA, 0) = LIste_F(0)
+                                LIste_AreaL(AnzA, 1) = LIste_F(1)
 
                             Next II
 
@@ -544,11 +535,11 @@ Public Class Schraffur
                         ' vertices. Inner picked points are replaced by the random samples.
                         AnzA += 1
 
-                        LIste_AreaL(AnzA, 0) = CDbl(ZW(1, 0))
-                        LIste_AreaL(AnzA, 1) = CDbl(ZW(1, 1))
+                        LIste_AreaL(AnzA, 0) = ZW(1, 0)
+                        LIste_AreaL(AnzA, 1) = ZW(1, 1)
 
                         CAD.AddLwPolyline(LIste_AreaL, 0, AnzA, False)
-                        Anz1 = CShort(CAD.LetztesElementIndex())
+                        Anz1 = CAD.LetztesElementIndex()
 
                     End If
                     ' A single click is dropped too, so it does not start the next line.

@@ -1,6 +1,3 @@
-Imports BricscadApp
-Imports BricscadDb
-
 Namespace ZendeRo_Win_24
 Public Class Video
 

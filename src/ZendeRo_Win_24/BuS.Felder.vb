@@ -177,7 +177,7 @@ Partial Friend Class BuS
     Public DiaSelectObj As PictureBox                        ' Bild, ausgewählt 
     Public DiaMoveObj As PictureBox                        ' verschobenes Bild
     Public BilderVerschieben As Boolean                       ' Option Bilder verschieben erlaubt (nur wenn eingeblendet)
-    Public DoppelKickOK As Boolean                       ' Keine weiteren Aktionen bei Doppelclick (erster Click kann trotzdem was ausgelöst haben)
+    Public DoppelKlickOK As Boolean                       ' Keine weiteren Aktionen bei Doppelclick (erster Click kann trotzdem was ausgelöst haben)
     Public FensterVorBib As FormWindowState                   ' Fenstereigenschaft vorher THUMB für Fenster ein/ausblenden
     ''' <summary>
     ''' A Private Const is fixed at compile time. Setting the border style elsewhere does not change

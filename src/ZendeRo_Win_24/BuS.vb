@@ -11,7 +11,7 @@ Partial Friend Class BuS
 
     ' in dieser Parts sind die Ereignisprozeduren die mehrere Control betreffen.
     ' Die Ereignisprozeduren die ein Control betreffen stehen in der Parts von dem Entsprechenden Control
-#Region "Bilddatein-Verwaltung"
+#Region "Bilddateien-Verwaltung"
 
 #Region "Fenster BuS"
 
@@ -245,7 +245,7 @@ Partial Friend Class BuS
         End If
     End Sub
 
-    Private Sub BUS_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
+    Private Sub BuS_HelpButtonClicked(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.HelpButtonClicked
         HilfeDateiStart("b-s_manager.html")
     End Sub
 
@@ -257,17 +257,15 @@ Partial Friend Class BuS
         mnuTsFehler.Text = ""
         ' DoubleClick acts only after a Click has set this flag and then clears it, so each click
         ' allows at most one double-click action.
-        DoppelKickOK = True ' wenn Click dann kann ein Doppel-Click kommen, sonst nicht
-        Dim PB As PictureBox = sender
-        DiaMarkieren(PB)
+        DoppelKlickOK = True ' wenn Click dann kann ein Doppel-Click kommen, sonst nicht
+        DiaMarkieren(sender)
         EingabeWechsel()
-        PB = Nothing
 
     End Sub
 
     Private Sub PB_DoubleClick(sender As Object, e As EventArgs) Handles PB1.DoubleClick, PB2.DoubleClick, PB3.DoubleClick, PB4.DoubleClick, PB5.DoubleClick, PB6.DoubleClick, PB7.DoubleClick, PB8.DoubleClick, PB9.DoubleClick, PB10.DoubleClick, PB11.DoubleClick, PB12.DoubleClick, PB13.DoubleClick, PB14.DoubleClick, PB15.DoubleClick, PB16.DoubleClick, PB17.DoubleClick, PB18.DoubleClick, PB19.DoubleClick, PB20.DoubleClick, PB21.DoubleClick, PB22.DoubleClick, PB23.DoubleClick, PB24.DoubleClick, PB25.DoubleClick, PB26.DoubleClick, PB27.DoubleClick, PB28.DoubleClick, PB29.DoubleClick, PB30.DoubleClick, PB31.DoubleClick, PB32.DoubleClick, PB33.DoubleClick, PB34.DoubleClick, PB35.DoubleClick, PB36.DoubleClick, PB37.DoubleClick, PB38.DoubleClick, PB39.DoubleClick, PB40.DoubleClick, PB41.DoubleClick, PB42.DoubleClick, PB43.DoubleClick, PB44.DoubleClick, PB45.DoubleClick, PB46.DoubleClick, PB47.DoubleClick, PB48.DoubleClick, PB49.DoubleClick, PB50.DoubleClick, PB51.DoubleClick, PB52.DoubleClick, PB53.DoubleClick, PB54.DoubleClick, PB55.DoubleClick, PB56.DoubleClick, PB57.DoubleClick, PB58.DoubleClick, PB59.DoubleClick, PB60.DoubleClick, PB61.DoubleClick, PB62.DoubleClick, PB63.DoubleClick, PB64.DoubleClick
         mnuTsFehler.Text = ""
-        If DoppelKickOK Then
+        If DoppelKlickOK Then
             Dim PB As PictureBox = sender
             ' An empty picture creates a new drawing on double-click; a filled one inserts its
             ' drawing.
@@ -276,7 +274,7 @@ Partial Friend Class BuS
             Else
                 DiaEinfügen(PB, False)
             End If
-            DoppelKickOK = False
+            DoppelKlickOK = False
         End If
 
     End Sub
@@ -309,8 +307,8 @@ Partial Friend Class BuS
                 Case MouseButtons.None
                     ' X and Y are joined with no separator, so X=1,Y=23 and X=12,Y=3 both give
                     ' "123" and the second move is taken as no move.
-                    If M_XY = CStr(e.X & e.Y) Then Exit Sub
-                    M_XY = CStr(e.X & e.Y)
+                    If M_XY = e.X & e.Y Then Exit Sub
+                    M_XY = e.X & e.Y
 
                     If sender.Image Is Nothing Then
                         .Visible = False
